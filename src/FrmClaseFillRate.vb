@@ -149,7 +149,8 @@ MalEjecutado:
             Dim ds As New DataTable
             ds.Load(reader)
             resultados.Add(ds)
-        Loop While reader.NextResult()
+            ' Load moves the reader on to the next result set, and closes it after the last one.
+        Loop While Not reader.IsClosed
 
         'Obtener los parámetros de salida
         Dim iError As Integer = CInt(cmd.Parameters("@iError").Value)

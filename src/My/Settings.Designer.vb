@@ -43,6 +43,51 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=quadenia;User ID=sa;Password=quadenia;Encrypt=False")>  _
+        Public ReadOnly Property CadenaConexion() As String
+            Get
+                Return CType(Me("CadenaConexion"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ENETREPORTESADMON")>  _
+        Public ReadOnly Property Modulo() As String
+            Get
+                Return CType(Me("Modulo"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://soporte.example/incidencias/alta.php")>  _
+        Public ReadOnly Property URL_Incidencias() As String
+            Get
+                Return CType(Me("URL_Incidencias"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://apps.example/Plantillas_Rpt/Facturas.Html")>  _
+        Public ReadOnly Property URL_PlantillaFactura() As String
+            Get
+                Return CType(Me("URL_PlantillaFactura"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://reports.example/Plantillas_Rpt/P_RPT_VTAS_001.html")>  _
+        Public ReadOnly Property URL_PlantillaVentas() As String
+            Get
+                Return CType(Me("URL_PlantillaVentas"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

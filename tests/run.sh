@@ -1,0 +1,55 @@
+#!/bin/bash
+# Builds quadeNia and its tests, starts PostgreSQL and the SQL Server stand-in on this machine,
+# loads db/ and tests/data/ into a fresh database, runs the tests under Mono and Xvfb, and stops
+# what it started. Ends with "N passed, N failed".
+set -e
+cd "$(dirname "$0")/.."
+RAIZ=$PWD
+need=""
+command -v mono >/dev/null || need="$need mono-complete"
+command -v xvfb-run >/dev/null || need="$need xvfb xauth"
+ls /usr/lib/postgresql/*/bin/initdb >/dev/null 2>&1 || need="$need postgresql"
+if [ -n "$need" ]; then
+    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
+fi
+PGBIN=$(ls -d /usr/lib/postgresql/*/bin | tail -1)
+PGPUERTO=${PGPUERTO:-5433}
+SQLPUERTO=${SQLPUERTO:-1433}
+TRABAJO=$(mktemp -d /tmp/quadenia-pruebas.XXXXXX)
+chmod 755 "$TRABAJO"
+
+parar() {
+    [ -n "$STANDIN" ] && kill "$STANDIN" 2>/dev/null || true
+    runuser -u postgres -- "$PGBIN/pg_ctl" -D "$TRABAJO/pg" -m fast stop >/dev/null 2>&1 || true
+}
+trap parar EXIT
+
+flock /tmp/build.lock dotnet build -v q -nologo stubs/SqlServer -o "$TRABAJO/standin" >/dev/null
+flock /tmp/build.lock dotnet build -v q -nologo tests/quadeNia.Tests.vbproj -o "$TRABAJO/pruebas" | grep -E ": error " && exit 1
+
+mkdir "$TRABAJO/pg" && chown postgres "$TRABAJO/pg"
+runuser -u postgres -- "$PGBIN/initdb" -D "$TRABAJO/pg" -U postgres --auth=trust >/dev/null
+runuser -u postgres -- "$PGBIN/pg_ctl" -D "$TRABAJO/pg" -o "-p $PGPUERTO -k $TRABAJO/pg -c listen_addresses=127.0.0.1" -w start >/dev/null
+export PGHOST=127.0.0.1 PGPORT=$PGPUERTO PGUSER=postgres
+db/cargar.sh quadenia
+for f in tests/data/[0-9]*.sql; do psql -q -v ON_ERROR_STOP=1 -d quadenia -f "$f" >/dev/null; done
+
+dotnet "$TRABAJO/standin/SqlServerStandIn.dll" "$SQLPUERTO" "Host=127.0.0.1;Port=$PGPUERTO;Username=postgres;Database=quadenia" >"$TRABAJO/standin.log" 2>&1 &
+STANDIN=$!
+for i in $(seq 50); do (echo >/dev/tcp/127.0.0.1/$SQLPUERTO) 2>/dev/null && break; sleep 0.2; done
+
+# The tests read the program's settings from their own config file, pointed at this run's stand-in.
+sed "s/127.0.0.1,1433/127.0.0.1,$SQLPUERTO/" src/App.config >"$TRABAJO/pruebas/quadeNia.Tests.dll.config"
+export MONO_IOMAP=all HOME="$TRABAJO/home"
+mkdir -p "$HOME/Documents"
+XUNIT=$(ls ~root/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe 2>/dev/null || ls "$NUGET_PACKAGES"/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+set +e
+xvfb-run -a mono "$XUNIT" "$TRABAJO/pruebas/quadeNia.Tests.dll" -parallel none -noshadow "$@" | tee "$TRABAJO/salida.txt"
+codigo=${PIPESTATUS[0]}
+total=$(grep -oE "Total: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
+fallas=$(grep -oE "Failed: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
+errores=$(grep -oE "Errors: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
+omitidas=$(grep -oE "Skipped: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
+total=${total:-0}; fallas=$(( ${fallas:-0} + ${errores:-0} )); omitidas=${omitidas:-0}
+echo "$(( total - fallas - omitidas )) passed, $fallas failed"
+[ "$codigo" = 0 ] && [ "$total" -gt 0 ]
