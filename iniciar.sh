@@ -17,6 +17,9 @@ runuser -u postgres -- "$PGBIN/pg_ctl" -D "$DATOS" -o "-p $PGPORT -k /tmp -c lis
 [ -n "$NUEVA" ] && db/cargar.sh quadenia
 dotnet build -v q -nologo stubs/SqlServer -o /tmp/quadenia-standin >/dev/null
 dotnet build -v q -nologo src/quadeNia.vbproj -o /tmp/quadenia >/dev/null
+# Here the report templates are the ones shipped with the build.
+sed -i "s#https://[a-z.]*/Plantillas_Rpt/#/tmp/quadenia/Plantillas/#" /tmp/quadenia/quadeNia.exe.config
+mkdir -p /tmp/quadenia-correo
 dotnet /tmp/quadenia-standin/SqlServerStandIn.dll 1433 "Host=127.0.0.1;Port=$PGPORT;Username=postgres;Database=quadenia" &
 STANDIN=$!
 trap 'kill $STANDIN' EXIT

@@ -146,9 +146,9 @@ L0:
         dtInfoVtsdelDia = TableResult.Tables(2)
         If TableResult.Tables(2).Rows.Count <= 0 Then
             RowTemDetalle = dtInfoVtsdelDia.NewRow
-            RowTemDetalle.Item("Lts_FacturadoHoy ") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Lts_FacturadoHoy") = FormatNumber(0, 2)
             RowTemDetalle.Item("ImpsinIva_FacturadoHoy") = FormatNumber(0, 2)
-            RowTemDetalle.Item("Lts_FacturadoAyer ") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Lts_FacturadoAyer") = FormatNumber(0, 2)
             RowTemDetalle.Item("ImpsinIva_FacturadoAyer") = FormatNumber(0, 2)
             dtInfoVtsdelDia.Rows.Add(RowTemDetalle)
         End If
@@ -156,9 +156,9 @@ L0:
         dtInfoMovMes = TableResult.Tables(3)
         If TableResult.Tables(3).Rows.Count <= 0 Then
             RowTemDetalle = dtInfoMovMes.NewRow
-            RowTemDetalle.Item("Num_FacturasCanc_Mes ") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Num_FacturasCanc_Mes") = FormatNumber(0, 2)
             RowTemDetalle.Item("Imp_FacturasCanc_Mes") = FormatNumber(0, 2)
-            RowTemDetalle.Item("Num_NCR_Mes ") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Num_NCR_Mes") = FormatNumber(0, 2)
             RowTemDetalle.Item("Imp_NCR_Mes") = FormatNumber(0, 2)
             dtInfoMovMes.Rows.Add(RowTemDetalle)
         End If
@@ -167,6 +167,7 @@ L0:
         If TableResult.Tables(4).Rows.Count <= 0 Then
             RowTemDetalle = dtInfoTopArtVtas.NewRow
             RowTemDetalle.Item("Articulo") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Descripcion") = FormatNumber(0, 2)
             RowTemDetalle.Item("Nombre") = FormatNumber(0, 2)
             RowTemDetalle.Item("Litros") = FormatNumber(0, 2)
             RowTemDetalle.Item("PrecioLto") = FormatNumber(0, 2)
@@ -179,7 +180,7 @@ L0:
             RowTemDetalle.Item("Id_Vendedor") = FormatNumber(0, 2)
             RowTemDetalle.Item("Nombre") = FormatNumber(0, 2)
             RowTemDetalle.Item("Litros") = FormatNumber(0, 2)
-            RowTemDetalle.Item("PrecioLto") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Importe") = FormatNumber(0, 2)
             dtInfoTopVendedorMes.Rows.Add(RowTemDetalle)
         End If
 
@@ -189,17 +190,17 @@ L0:
             RowTemDetalle.Item("Id_Vendedor") = FormatNumber(0, 2)
             RowTemDetalle.Item("Nombre") = FormatNumber(0, 2)
             RowTemDetalle.Item("Litros") = FormatNumber(0, 2)
-            RowTemDetalle.Item("PrecioLto") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Importe") = FormatNumber(0, 2)
             dtInfoLowVendedorMes.Rows.Add(RowTemDetalle)
         End If
 
         dtInfoTopClientesMes = TableResult.Tables(7)
-        If TableResult.Tables(6).Rows.Count <= 0 Then
+        If TableResult.Tables(7).Rows.Count <= 0 Then
             RowTemDetalle = dtInfoTopClientesMes.NewRow
             RowTemDetalle.Item("Id_Cliente") = FormatNumber(0, 2)
             RowTemDetalle.Item("Nombre") = FormatNumber(0, 2)
             RowTemDetalle.Item("Litros") = FormatNumber(0, 2)
-            RowTemDetalle.Item("PrecioLto") = FormatNumber(0, 2)
+            RowTemDetalle.Item("Importe") = FormatNumber(0, 2)
             dtInfoTopClientesMes.Rows.Add(RowTemDetalle)
         End If
     End Sub
@@ -273,9 +274,9 @@ L0:
         ChartVtasLts.Series("Series1").Points(1).SetValueXY("Proyección", FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_ProyectadoAct"), 2))
         ChartVtasLts.Series("Series1").Points(2).SetValueXY("Venta", FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAct"), 2))
 
-        ChartTopVendedores.Series(0).Points(0).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAnt"), 2)
-        ChartTopVendedores.Series(0).Points(1).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_ProyectadoAct"), 2)
-        ChartTopVendedores.Series(0).Points(2).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAct"), 2)
+        ChartVtasLts.Series("Series1").Points(0).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAnt"), 2)
+        ChartVtasLts.Series("Series1").Points(1).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_ProyectadoAct"), 2)
+        ChartVtasLts.Series("Series1").Points(2).LegendToolTip = FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAct"), 2)
 
         ' Old callouts are removed first. Otherwise every refresh would stack a new set on top of
         ' the previous ones.

@@ -233,7 +233,7 @@ Public Class MdiPrincipal
 
     Private Sub btnFlujoEfectivo_Click(sender As Object, e As EventArgs) Handles btnFlujoEfectivo.Click
         Glb_sURL_Rpts = "http://reportes.example:8081/app_Reportes/modulos/contabilidad/conta-flujo.php?I=" & Glb_Usuario & "&E=" & "&G=" & Glb_GrupoUsuario
-        CambiarTab("FrmRptsFinaFnzas")
+        CambiarTab("FrmRptsFinanzas")
     End Sub
 
     Private Sub btnEdoResxSuc_Click(sender As Object, e As EventArgs) Handles btnEdoResxSuc.Click
@@ -450,7 +450,7 @@ Public Class MdiPrincipal
 
     Private Sub btnEdoResuConsolidado_Click(sender As Object, e As EventArgs)
         Glb_sURL_Rpts = "http://reportes.example:8081/app_Reportes/modulos/contabilidad/conta-edores_consolidado.php?I=" & Glb_Usuario & "&E=" & "&G=" & Glb_GrupoUsuario
-        CambiarTab("FrmRptsFinaFnzas")
+        CambiarTab("FrmRptsFinanzas")
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

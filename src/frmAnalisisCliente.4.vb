@@ -151,6 +151,29 @@ Partial Public Class frmAnalisisCliente
 
     End Sub
 
+    Private Sub rbMargen_CheckedChanged(sender As Object, e As EventArgs) Handles rbMargen.CheckedChanged
+        ' The designer checks rbMargen before the sales grid has its columns.
+        If dgvVentasCliente.Columns.Count = 0 Then Exit Sub
+        invisiblemargen()
+    End Sub
+
+    Private Sub rbMargenC_CheckedChanged(sender As Object, e As EventArgs) Handles rbMargenC.CheckedChanged
+        invisiblemargen()
+    End Sub
+
+    ''' <summary>
+    ''' Paints the sales grid in bands by branch: the rows of every other branch take colorBanda.
+    ''' </summary>
+    Private Sub pintargrid(colorBanda As Color)
+        Dim bPintar As Boolean = False
+        For i As Integer = 0 To dgvVentasCliente.Rows.Count - 1
+            If i > 0 AndAlso dgvVentasCliente.Rows(i).Cells(0).Value <> dgvVentasCliente.Rows(i - 1).Cells(0).Value Then
+                bPintar = Not bPintar
+            End If
+            dgvVentasCliente.Rows(i).DefaultCellStyle.BackColor = If(bPintar, colorBanda, Color.White)
+        Next
+    End Sub
+
     Private Sub Label1_DoubleClick(sender As Object, e As EventArgs) Handles Label1.DoubleClick
         pintargrid(Color.LightGray)
     End Sub

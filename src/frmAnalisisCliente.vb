@@ -35,6 +35,6 @@ Partial Public Class frmAnalisisCliente
     ''' Declared without WithEvents, so no Handles clause can bind to this field's events. Any
     ''' handler has to be attached with AddHandler and removed with RemoveHandler.
     ''' </summary>
-    Dim miBackWorker As miBackWorker
+    Dim miBackWorker As New miBackWorker
 
 End Class

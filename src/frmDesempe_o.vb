@@ -399,6 +399,7 @@ Public Class frmDesempeño
 
 
     Private Function IsTheSameCellValue(column As Integer, row As Integer) As Boolean
+        Return dgvDesempeño(column, row).Value.ToString = dgvDesempeño(column, row + 1).Value.ToString
     End Function
     Private Function bordestodos(column As Integer, row As Integer, dgv As DataGridView) As Boolean
         'esta funcion pinta todos los bordes blancos
@@ -703,7 +704,7 @@ Public Class frmDesempeño
         ' Any runtime error jumps to L2, which closes the modal and shows the error.
         On Error GoTo L2
         miBackWorker.IniciarModal(2)
-        Dim url As String = "https://reports.example/Plantillas_Rpt/P_RPT_VTAS_001.html"
+        Dim url As String = My.Settings.URL_PlantillaVentas
         Dim wc As New System.Net.WebClient()
 
         Dim sr As New System.IO.StreamReader(wc.OpenRead(url))

@@ -867,7 +867,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
     End Sub
 
     Private Sub exportarxcl(dgvtem As DataGridView)
-        BackgroundWorker2.RunWorkerAsync()
+        BackgroundWorker2.RunWorkerAsync(dgvtem)
     End Sub
 
     Private Sub ReleaseObject(ByVal obj As Object)
@@ -886,7 +886,8 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
     Private miBackWorker As New miBackWorker
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         miBackWorker.IniciarModal(2)
-
+        Call New FrmClaseFillRate().ExportarGridAExcelconColores(e.Argument)
+        BackgroundWorker2.ReportProgress(100)
     End Sub
 
     Private Sub BackgroundWorker2_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker2.ProgressChanged

@@ -14,8 +14,8 @@ Partial Public Class frmLitrosXvendedor
 
 
         dgvvendedores.Rows.Clear()
-        ' Stays "0" when the combo shows SELECCIONAR or is blank.
-        Dim VendorId As String = "0"
+        ' Stays "*" (every seller) when the combo shows SELECCIONAR or is blank.
+        Dim VendorId As String = "*"
         If CmbVendedores.Text <> "SELECCIONAR" Then
 
             If Len(Trim(Me.CmbVendedores.Text)) > 0 Then VendorId = CmbVendedores.SelectedValue.ToString()
@@ -33,7 +33,7 @@ Partial Public Class frmLitrosXvendedor
                            Litros = x.Field(Of Double)("Litros"),
                            ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"),
                            ImpConIVA = x.Field(Of Double)("Importe_con_IVA")
-                    Where (id_Vendedor Like VendorId)
+                    Where (id_Vendedor Like VendorId) And (Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "")
 
 
         ' One group per seller id. The seller's name, and so its chart label, comes from the

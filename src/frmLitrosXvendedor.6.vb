@@ -13,7 +13,7 @@ Partial Public Class frmLitrosXvendedor
         Me.miBackWorker.IniciarModal(2)
 
         If dgvFacturas.Columns(e.ColumnIndex).Name = "ColMovimiento" Then
-            Dim direccion As String = "https://apps.example/Plantillas_Rpt/Facturas.Html"
+            Dim direccion As String = New Uri(New Uri(Reflection.Assembly.GetExecutingAssembly().Location), My.Settings.URL_PlantillaFactura).AbsoluteUri
             Dim webclient As WebClient = New WebClient()
             Dim sr As StreamReader
             sr = New StreamReader(webclient.OpenRead(direccion))

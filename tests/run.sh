@@ -38,13 +38,16 @@ dotnet "$TRABAJO/standin/SqlServerStandIn.dll" "$SQLPUERTO" "Host=127.0.0.1;Port
 STANDIN=$!
 for i in $(seq 50); do (echo >/dev/tcp/127.0.0.1/$SQLPUERTO) 2>/dev/null && break; sleep 0.2; done
 
-# The tests read the program's settings from their own config file, pointed at this run's stand-in.
-sed "s/127.0.0.1,1433/127.0.0.1,$SQLPUERTO/" src/App.config >"$TRABAJO/pruebas/quadeNia.Tests.dll.config"
+# The tests run in the runner's own process (-noappdomain), so the program's settings come from the
+# runner's config file: this run's stand-in and the templates shipped with the build.
+XUNIT=$(ls -d ~root/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 2>/dev/null || ls -d "$NUGET_PACKAGES"/xunit.runner.console/2.9.3/tools/net472)
+cp -r "$XUNIT" "$TRABAJO/xunit"
+sed -e "s#127.0.0.1,1433#127.0.0.1,$SQLPUERTO#" \
+    -e "s#https://[a-z.]*/Plantillas_Rpt/#$TRABAJO/pruebas/Plantillas/#" src/App.config >"$TRABAJO/xunit/xunit.console.exe.config"
 export MONO_IOMAP=all HOME="$TRABAJO/home"
-mkdir -p "$HOME/Documents"
-XUNIT=$(ls ~root/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe 2>/dev/null || ls "$NUGET_PACKAGES"/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+mkdir -p "$HOME/Documents" /tmp/quadenia-correo
 set +e
-xvfb-run -a mono "$XUNIT" "$TRABAJO/pruebas/quadeNia.Tests.dll" -parallel none -noshadow "$@" | tee "$TRABAJO/salida.txt"
+xvfb-run -a mono "$TRABAJO/xunit/xunit.console.exe" "$TRABAJO/pruebas/quadeNia.Tests.dll" -parallel none -noshadow -noappdomain "$@" | tee "$TRABAJO/salida.txt"
 codigo=${PIPESTATUS[0]}
 total=$(grep -oE "Total: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
 fallas=$(grep -oE "Failed: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
