@@ -125,12 +125,24 @@ Public Class PrincipalTests
     End Sub
 
     <Fact>
-    Public Sub Flujo_de_efectivo_abre_FrmRptsFinanzas_con_su_direccion()
+    Public Sub Estados_Financieros_abren_FrmRptsFinanzas_con_la_direccion_de_su_reporte()
+        Dim reportes As New Dictionary(Of String, String) From {
+            {"btnEdoRes_Click", "conta-edoresultadosxsucursal"}, {"btnBalGral_Click", "conta-balancegral"},
+            {"btnEdoOriyApl_Click", "conta-edooryapl"}, {"btnGastos_Click", "conta-gastos"},
+            {"btnAnaliticas_Click", "conta-gastos_analiticas"}, {"btnBalResumido_Click", "conta-balresumido"},
+            {"btnFlujoEfectivo_Click", "conta-flujo"}, {"btnEdoResxSuc_Click", "conta-edoresultadosxsucursal"},
+            {"btnEdoResuConsolidado_Click", "conta-edores_consolidado"}}
         Using New Dialogos()
             Dim mdi = Entrar("PRADMIN", "clave1")
-            Pulsar(mdi, "btnFlujoEfectivo_Click")
-            Assert.NotNull(Application.OpenForms("FrmRptsFinanzas"))
-            Assert.EndsWith("conta-flujo.php?I=PRADMIN&E=&G=PR DIRECCION", Glb_sURL_Rpts)
+            Dim pestanas = Control(Of MdiTabControl.TabControl)(mdi, "TabContainerPrincipal")
+            For Each reporte In reportes
+                Pulsar(mdi, reporte.Key)
+                Assert.Equal("http://reportes.example:8081/app_Reportes/modulos/contabilidad/" & reporte.Value &
+                             ".php?I=PRADMIN&E=&G=PR DIRECCION", Glb_sURL_Rpts)
+                Dim visor As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) TypeOf f Is FrmRptsFinanzas)
+                Assert.NotNull(pestanas.TabPages(visor))
+                visor.Close()
+            Next
         End Using
     End Sub
 
