@@ -114,7 +114,7 @@ Public Class AnalisisClienteTests
         Using frm = Abrir()
             Ctl(Of ComboBox)(frm, "cmbSucursales").SelectedItem = "AN NORTE"
             Consultar(frm, "ANC1")
-            Assert.Equal({"B-3"}, Ctl(Of DataGridView)(frm, "dgvDiasPago").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColdpFolioFactura").Value)))
+            Assert.Equal({"2003"}, Ctl(Of DataGridView)(frm, "dgvDiasPago").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColdpFolioFactura").Value)))
             Assert.Equal(Format(500, "C2"), Ctl(Of Label)(frm, "lblSaldoTotal").Text)
             Assert.Equal(2, Ctl(Of DataGridView)(frm, "dgvVentasCliente").Rows.Count)
         End Using

@@ -12,7 +12,7 @@ INSERT INTO clientes (id_cliente, nombre, id_sucursal, id_vendedor) VALUES ('PRC
     ('PRC2', 'PR CLIENTE DOS', 'PR-S1', 'PRV2');
 INSERT INTO articulos VALUES ('PRA1', 'PR ACEITE 4L', 4, 'PZA'), ('PRA2', 'PR GRASA 1KG', 1, 'PZA');
 INSERT INTO facturas (movimiento, folio, id_empresa, id_sucursal, id_vendedor, id_cliente, fecha, estatus, vencimiento, saldo)
-    SELECT mv, 'PR-' || mv, 'PRE', 'PR-S1', v, c, f, e, vt, s FROM (VALUES
+    SELECT mv, '50' || right(mv, 1), 'PRE', 'PR-S1', v, c, f, e, vt, s FROM (VALUES
         ('PRF1', 'PRV1', 'PRC1', current_date + time '10:00', 'VIGENTE', NULL, 0),
         ('PRF2', 'PRV2', 'PRC2', current_date + time '11:00', 'VIGENTE', NULL, 0),
         ('PRF3', 'PRV1', 'PRC1', current_date - 1 + time '12:00', 'VIGENTE', NULL, 0),

@@ -16,7 +16,7 @@ INSERT INTO objetivos_vendedor
          date_trunc('month', now() - interval '1 month') m;
 -- Invoices on days 3, 10 and 20 of last month, and one on day 25 (after the day the tests pick).
 INSERT INTO facturas (movimiento, folio, id_empresa, id_sucursal, id_vendedor, id_cliente, fecha)
-    SELECT mv, 'F' || mv, 'EAGLE', s, v, c, date_trunc('month', now() - interval '1 month') + (d - 1) * interval '1 day'
+    SELECT mv, '30' || right(mv, 1), 'EAGLE', s, v, c, date_trunc('month', now() - interval '1 month') + (d - 1) * interval '1 day'
     FROM (VALUES ('D3F1', 'D3A', 'D301', 'D3C1', 3), ('D3F2', 'D3A', 'D301', 'D3C2', 10), ('D3F3', 'D3A', 'D302', 'D3C3', 10),
                  ('D3F4', 'D3B', 'D303', 'D3C4', 20), ('D3F5', 'D3A', 'D301', 'D3C1', 25)) f (mv, s, v, c, d);
 INSERT INTO factura_det (movimiento, renglon, id_articulo, cantidad, litros, precio, importe, iva, costo) VALUES
