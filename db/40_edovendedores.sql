@@ -8,29 +8,16 @@ CREATE TABLE gastos_vendedor (id serial PRIMARY KEY, id_vendedor text NOT NULL R
 -- (repeated on each of the seller's lines). An empty list or seller takes everything.
 CREATE FUNCTION rep_sp_rpt_ventas_diarias_det_edo(segmentos text[], canales text[], zonas text[], sucursales text[],
     vendedor text, moneda text, fechainicio text, fechafin text)
-RETURNS TABLE ("Movimiento_Fact" text, "Movimiento_ReFact" text, "TipoDocto" text, "Sucursal" text, "Id_Zona" text,
-    "Zona" text, "Fecha_Fact" timestamp, "Fecha_ReFact" timestamp, "ID_Vendedor" text, "Vendedor" text, "Folio" text,
-    "ID_Cliente" text, "Cliente" text, "Articulo" text, "ArticuloR" text, "Descripcion" text, "Cantidad" numeric,
-    "Litros" numeric, "Importe_sin_IVA" numeric, "Importe_con_IVA" numeric, "Importe_Costo" numeric, "Margen" numeric,
-    "Importe_CostoC" numeric, "MargenC" numeric, "GastoTT" numeric)
+RETURNS TABLE ("Movimiento_Fact" text, "Movimiento_ReFact" text, "TipoDocto" text, "Sucursal" text, "Id_Zona" text, "Zona" text,
+    "Fecha_Fact" timestamp, "Fecha_ReFact" timestamp, "ID_Vendedor" text, "Vendedor" text, "Folio" text, "ID_Cliente" text,
+    "Cliente" text, "Articulo" text, "ArticuloR" text, "Descripcion" text, "Litros" numeric, "Importe_sin_IVA" numeric,
+    "Importe_con_IVA" numeric, "Importe_Costo" numeric, "Margen" numeric, "Importe_CostoC" numeric, "MargenC" numeric,
+    "Cantidad" numeric, "GastoTT" numeric)
 LANGUAGE sql AS $$
-    SELECT f.movimiento, f.movimiento_refact, f.tipo_docto, s.nombre, z.id_zona, z.zona, f.fecha,
-        coalesce(f.fecha_refact, f.fecha), v.id_vendedor, v.nombre, f.folio, c.id_cliente, c.nombre, d.id_articulo,
-        d.id_articulo, a.descripcion, d.cantidad, d.litros, d.importe, d.importe + d.iva, d.costo, d.importe - d.costo,
-        d.costo_c, d.importe - d.costo_c,
-        (SELECT coalesce(sum(g.importe), 0) FROM gastos_vendedor g WHERE g.id_vendedor = f.id_vendedor
+    SELECT d.*, (SELECT coalesce(sum(g.importe), 0) FROM gastos_vendedor g WHERE g.id_vendedor = d."ID_Vendedor"
             AND g.fecha BETWEEN fechainicio::timestamp AND fechafin::timestamp)
-    FROM facturas f JOIN factura_det d ON d.movimiento = f.movimiento JOIN articulos a ON a.id_articulo = d.id_articulo
-        JOIN clientes c ON c.id_cliente = f.id_cliente JOIN vendedores v ON v.id_vendedor = f.id_vendedor
-        JOIN sucursales s ON s.id_sucursal = f.id_sucursal JOIN gob_zonas z ON z.id_zona = s.id_zona
-    WHERE f.tipo_docto = 'FACTURA' AND f.estatus = 'VIGENTE' AND f.moneda = $6
-        AND f.fecha BETWEEN fechainicio::timestamp AND fechafin::timestamp
-        AND (vendedor = '' OR f.id_vendedor = vendedor)
-        AND (cardinality(segmentos) = 0 OR c.segmento = ANY (segmentos))
-        AND (cardinality(canales) = 0 OR c.canal = ANY (canales))
-        AND (cardinality(zonas) = 0 OR s.id_zona = ANY (zonas))
-        AND (cardinality(sucursales) = 0 OR s.nombre = ANY (sucursales))
-    ORDER BY f.fecha, f.movimiento, d.renglon $$;
+    FROM rep_sp_rpt_ventas_diarias_det(segmentos, canales, zonas, sucursales, '', moneda, fechainicio, fechafin) d
+    WHERE vendedor = '' OR d."ID_Vendedor" = vendedor $$;
 
 -- A seller's figures per month of the range: group 1 the sales lines (LITROS, VENTAS, COSTO DE VENTA,
 -- UTILIDAD BRUTA), group 2 each expense concept and last TOTAL GASTOS; with the month's sales and litres.

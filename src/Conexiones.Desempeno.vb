@@ -8,8 +8,7 @@ Partial Module Conexiones
     ''' ENERO..DICIEMBRE to 1..12; any other text gives 0.
     ''' </summary>
     Public Function NumMes(sMes As String) As Integer
-        Return Array.IndexOf(New String() {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO",
-                                           "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}, Trim(sMes).ToUpper) + 1
+        Return Array.IndexOf(aMeses, Trim(sMes).ToUpper) + 1
     End Function
 
     ''' <summary>

@@ -1,4 +1,6 @@
 Partial Public Module VOficina
+    Friend ReadOnly aMeses() As String = {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO",
+                                          "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}
 
     ''' <summary>
     ''' El nombre del día en español y en mayúsculas (DashBoardVentas).
@@ -19,8 +21,6 @@ Partial Public Module VOficina
     ''' El nombre del mes (1 a 12) en español y en mayúsculas.
     ''' </summary>
     Public Function NombreMes(iMes As Integer) As String
-        Dim aMeses() As String = {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO",
-                                  "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}
         Return aMeses(iMes - 1)
     End Function
 End Module
