@@ -15,7 +15,8 @@ CREATE TABLE clientes (id_cliente text PRIMARY KEY, nombre text NOT NULL, rfc te
 CREATE TABLE articulos (id_articulo text PRIMARY KEY, descripcion text NOT NULL, litros numeric NOT NULL DEFAULT 0,
     unidad text NOT NULL DEFAULT 'PZA');
 
--- Invoices (tipo_docto FACTURA) with their lines; saldo and vencimiento are the receivables.
+-- Invoices (tipo_docto FACTURA) with their lines; saldo and vencimiento are the receivables. A line's costo
+-- and costo_c are the cost of the whole line (all its units), beside its importe.
 CREATE TABLE facturas (movimiento text PRIMARY KEY, folio text NOT NULL, tipo_docto text NOT NULL DEFAULT 'FACTURA',
     id_empresa text REFERENCES empresas, id_sucursal text REFERENCES sucursales, id_vendedor text REFERENCES vendedores,
     id_cliente text REFERENCES clientes, fecha timestamp NOT NULL, moneda text NOT NULL DEFAULT 'MXN',
@@ -35,7 +36,7 @@ CREATE TABLE proyecciones (anio integer, mes integer, id_sucursal text REFERENCE
 CREATE TABLE usuarios (usuario text PRIMARY KEY, nombre text NOT NULL DEFAULT '', password text NOT NULL,
     grupo text NOT NULL, tipo_perfil text NOT NULL DEFAULT 'INCLUYENTE', ver_costos text NOT NULL DEFAULT 'SI',
     id_empresa text REFERENCES empresas);
--- The menu groups (VENTAS, FINANZAS, DASHBOARDS, RH, ...) each user group may open.
+-- The menu groups (VENTAS, FINANZAS, DASHBOARDS, RECURSOS HUMANOS, ...) each user group may open.
 CREATE TABLE accesos_perfil (grupo_usuario text NOT NULL, grupo text NOT NULL, PRIMARY KEY (grupo_usuario, grupo));
 CREATE TABLE log_consultas (id serial PRIMARY KEY, usuario text NOT NULL, id_modulo text NOT NULL, pantalla text NOT NULL,
     accion text NOT NULL, detalle text NOT NULL, fecha timestamp NOT NULL);

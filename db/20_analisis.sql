@@ -38,10 +38,11 @@ LANGUAGE sql AS $$
         AND f.saldo > 0
     ORDER BY f.fecha, f.folio $$;
 
--- The client's sales by branch and article for the fourteen months from fechainicio's month (column k is
--- the k-th month), invoices up to fechafin: Sucursal, Codigo, Producto, Presentacion, Factor (litres a
--- unit), Litros1..14, Margen1..14 and MargenC1..14 (fractions of the amount, on costo and costo_c) and
--- Precio1..14 (amount a litre), the sales grid's column order. A second result set holds the totals row.
+-- The client's sales by branch and article in the fourteen months up to this one (column k is the month
+-- 14 - k months before this one, as the grid's headers), invoices from fechainicio's month to fechafin:
+-- Sucursal, Codigo, Producto, Presentacion, Factor (litres a unit), Litros1..14, Margen1..14 and MargenC1..14
+-- (fractions of the amount, on costo and costo_c) and Precio1..14 (amount a litre), the sales grid's column order.
+-- A second result set holds the totals row.
 CREATE FUNCTION cli_sp_ventacliente(cliente text, sucursal text, fechainicio timestamp, fechafin timestamp)
 RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
 DECLARE
@@ -50,7 +51,7 @@ DECLARE
     columnas text;
     origen text := ' FROM (SELECT s.nombre AS suc, a.id_articulo, a.descripcion, a.unidad, a.litros AS factor,
             d.litros, d.importe, d.costo, d.costo_c, (extract(year FROM f.fecha) * 12 + extract(month FROM f.fecha)
-            - extract(year FROM $3) * 12 - extract(month FROM $3) + 1)::int AS mes
+            - extract(year FROM current_date) * 12 - extract(month FROM current_date) + 14)::int AS mes
         FROM facturas f JOIN factura_det d ON d.movimiento = f.movimiento JOIN articulos a ON a.id_articulo = d.id_articulo
         JOIN sucursales s ON s.id_sucursal = f.id_sucursal
         WHERE f.id_cliente = $1 AND ($2 = ''TODAS'' OR s.nombre = $2) AND f.estatus = ''VIGENTE''

@@ -63,14 +63,14 @@ LANGUAGE sql AS $$
     WHERE x.id_cliente = cliente AND (vendedor = '' OR x.id_vendedor = vendedor) AND (sucursal = '' OR s.nombre = sucursal)
     ORDER BY x.fecha, x.movimiento $$;
 
--- The lines of one invoice; Margen is a fraction of the price.
+-- The lines of one invoice: Costo is the unit cost; Margen is a fraction of the amount.
 CREATE FUNCTION rpt_sp_vtasobjetivosxmes_articulo(sucursal text, vendedor text, cliente text, mov text, anio integer,
     mes integer, dia integer)
 RETURNS TABLE ("Articulo" text, "Nombre" text, "UnidadVta" text, "Costo" numeric, "PrecioVenta" numeric,
     "Margen" numeric, "Cantidad" numeric, "Litros" numeric, "Importe" numeric)
 LANGUAGE sql AS $$
-    SELECT a.id_articulo, a.descripcion, a.unidad, d.costo, d.precio,
-        CASE WHEN d.precio = 0 THEN 0 ELSE (d.precio - d.costo) / d.precio END, d.cantidad, d.litros, d.importe
+    SELECT a.id_articulo, a.descripcion, a.unidad, d.costo / nullif(d.cantidad, 0), d.precio,
+        CASE WHEN d.importe = 0 THEN 0 ELSE (d.importe - d.costo) / d.importe END, d.cantidad, d.litros, d.importe
     FROM factura_det d JOIN articulos a ON a.id_articulo = d.id_articulo
     WHERE d.movimiento = mov ORDER BY d.renglon $$;
 

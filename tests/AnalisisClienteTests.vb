@@ -76,6 +76,20 @@ Public Class AnalisisClienteTests
     End Sub
 
     <Fact>
+    Public Sub Otra_fecha_inicial_deja_cada_mes_bajo_su_encabezado()
+        Using frm = Abrir()
+            Ctl(Of DateTimePicker)(frm, "dtFechaInicio").Value = Today.AddDays(-45)
+            Consultar(frm, "ANC1")
+            ' B-6 (5 days ago): 10 litres of ANA2 at AN NORTE, under the header of its month.
+            Dim ventas = Ctl(Of DataGridView)(frm, "dgvVentasCliente")
+            Dim fila = ventas.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "AN NORTE" And CStr(r.Cells(1).Value) = "ANA2")
+            Dim d As Date = Today.AddDays(-5)
+            Assert.Equal("Vol. Lts " & d.ToString("MMM").ToUpper & "-" & d.Year, ventas.Columns(4 + Mes(5)).HeaderText)
+            Assert.Equal(10.0, CDbl(fila.Cells(4 + Mes(5)).Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub El_dialogo_de_busqueda_pone_el_cliente()
         Using frm = Abrir(), d As New Dialogos(manejador:=Sub(dialogo)
                                                              Ctl(Of TextBox)(dialogo, "TxtBuscar").Text = "AN CLIENTE DOS"

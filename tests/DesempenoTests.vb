@@ -87,7 +87,8 @@ Public Class DesempenoTests
             Assert.Equal("TabArticulo", tabs.SelectedTab.Name)
             Dim articulos = Ctl(Of DataGridView)(frm, "dgvDesempeñoArticulo")
             Assert.Equal({"D3-ACE", "D3-ANT"}, articulos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
-            Assert.Equal(0.25, articulos(5, 0).Value)
+            ' The line's cost 45,000 on 200 units at 300 (amount 60,000): unit cost 225, margin 25%.
+            Assert.Equal({225.0, 0.25}, {CDbl(articulos(3, 0).Value), CDbl(articulos(5, 0).Value)})
             Dim anterior = Ctl(Of Button)(frm, "btnAnterior")
             anterior.PerformClick()
             Assert.Equal("TabClientes", tabs.SelectedTab.Name)

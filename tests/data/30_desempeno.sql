@@ -20,11 +20,11 @@ INSERT INTO facturas (movimiento, folio, id_empresa, id_sucursal, id_vendedor, i
     FROM (VALUES ('D3F1', 'D3A', 'D301', 'D3C1', 3), ('D3F2', 'D3A', 'D301', 'D3C2', 10), ('D3F3', 'D3A', 'D302', 'D3C3', 10),
                  ('D3F4', 'D3B', 'D303', 'D3C4', 20), ('D3F5', 'D3A', 'D301', 'D3C1', 25)) f (mv, s, v, c, d);
 INSERT INTO factura_det (movimiento, renglon, id_articulo, cantidad, litros, precio, importe, iva, costo) VALUES
-    ('D3F1', 1, 'D3-ACE', 200, 800, 300, 60000, 9600, 225), ('D3F1', 2, 'D3-ANT', 100, 100, 50, 5000, 800, 40),
-    ('D3F2', 1, 'D3-ACE', 75, 300, 300, 22500, 3600, 225),
-    ('D3F3', 1, 'D3-ACE', 125, 500, 300, 37500, 6000, 225),
-    ('D3F4', 1, 'D3-ANT', 300, 300, 50, 15000, 2400, 40),
-    ('D3F5', 1, 'D3-ACE', 50, 200, 300, 15000, 2400, 225);
+    ('D3F1', 1, 'D3-ACE', 200, 800, 300, 60000, 9600, 45000), ('D3F1', 2, 'D3-ANT', 100, 100, 50, 5000, 800, 4000),
+    ('D3F2', 1, 'D3-ACE', 75, 300, 300, 22500, 3600, 16875),
+    ('D3F3', 1, 'D3-ACE', 125, 500, 300, 37500, 6000, 28125),
+    ('D3F4', 1, 'D3-ANT', 300, 300, 50, 15000, 2400, 12000),
+    ('D3F5', 1, 'D3-ACE', 50, 200, 300, 15000, 2400, 11250);
 INSERT INTO contactos_reporte (nombre, correo, id_region, id_zona, id_sucursal, id_vendedor) VALUES
     ('GERENTE DESEMPENO', 'gerente.d3@quadenia.example', 'D3', NULL, NULL, NULL),
     ('JEFE DES NORTE', 'norte.d3@quadenia.example', NULL, NULL, 'D3A', NULL),
