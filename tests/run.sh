@@ -7,7 +7,7 @@ cd "$(dirname "$0")/.."
 RAIZ=$PWD
 need=""
 command -v mono >/dev/null || need="$need mono-complete"
-command -v xvfb-run >/dev/null || need="$need xvfb xauth"
+command -v Xvfb >/dev/null || need="$need xvfb"
 ls /usr/lib/postgresql/*/bin/initdb >/dev/null 2>&1 || need="$need postgresql"
 if [ -n "$need" ]; then
     apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
@@ -20,6 +20,7 @@ chmod 755 "$TRABAJO"
 
 parar() {
     [ -n "$STANDIN" ] && kill "$STANDIN" 2>/dev/null || true
+    [ -n "$XVFB" ] && kill "$XVFB" 2>/dev/null || true
     runuser -u postgres -- "$PGBIN/pg_ctl" -D "$TRABAJO/pg" -m fast stop >/dev/null 2>&1 || true
 }
 trap parar EXIT
@@ -47,8 +48,19 @@ sed -e "s#127.0.0.1,1433#127.0.0.1,$SQLPUERTO#" \
 export MONO_IOMAP=all HOME="$TRABAJO/home"
 mkdir -p "$HOME/Documents" /tmp/quadenia-correo
 set +e
-xvfb-run -a mono "$TRABAJO/xunit/xunit.console.exe" "$TRABAJO/pruebas/quadeNia.Tests.dll" -parallel none -noshadow -noappdomain "$@" | tee "$TRABAJO/salida.txt"
-codigo=${PIPESTATUS[0]}
+# The run's own X server: -displayfd picks a free display and names it once it takes connections.
+# A run whose display could not be opened (the server gone) is run once more on a new server.
+for intento in 1 2; do
+    [ -n "$XVFB" ] && kill "$XVFB" 2>/dev/null
+    Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$TRABAJO/pantalla" 2>>"$TRABAJO/xvfb.log" &
+    XVFB=$!
+    for i in $(seq 50); do [ -s "$TRABAJO/pantalla" ] && break; sleep 0.2; done
+    export DISPLAY=:$(cat "$TRABAJO/pantalla")
+    mono "$TRABAJO/xunit/xunit.console.exe" "$TRABAJO/pruebas/quadeNia.Tests.dll" -parallel none -noshadow -noappdomain "$@" | tee "$TRABAJO/salida.txt"
+    codigo=${PIPESTATUS[0]}
+    grep -q "Could not open display" "$TRABAJO/salida.txt" || break
+    echo "The display $DISPLAY could not be opened; Xvfb said:"; tail -5 "$TRABAJO/xvfb.log"
+done
 total=$(grep -oE "Total: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
 fallas=$(grep -oE "Failed: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
 errores=$(grep -oE "Errors: [0-9]+" "$TRABAJO/salida.txt" | tail -1 | grep -oE "[0-9]+")
