@@ -25,8 +25,8 @@ parar() {
 }
 trap parar EXIT
 
-flock /tmp/build.lock dotnet build -v q -nologo stubs/SqlServer -o "$TRABAJO/standin" >/dev/null
-flock /tmp/build.lock dotnet build -v q -nologo tests/quadeNia.Tests.vbproj -o "$TRABAJO/pruebas" | grep -E ": error " && exit 1
+flock -o /tmp/build.lock dotnet build -v q -nologo stubs/SqlServer -o "$TRABAJO/standin" >/dev/null
+flock -o /tmp/build.lock dotnet build -v q -nologo tests/quadeNia.Tests.vbproj -o "$TRABAJO/pruebas" | grep -E ": error " && exit 1
 
 mkdir "$TRABAJO/pg" && chown postgres "$TRABAJO/pg"
 runuser -u postgres -- "$PGBIN/initdb" -D "$TRABAJO/pg" -U postgres --auth=trust >/dev/null
