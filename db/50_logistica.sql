@@ -51,7 +51,7 @@ LANGUAGE sql AS $$
     GROUP BY p.id_pedido, s.nombre, c.nombre
     ORDER BY p.fecha_pedido, p.id_pedido $$;
 
--- The dashboard's indicators per branch, over the same orders (days without a delivery count as 0).
+-- The dashboard's indicators per branch, over the same orders (day averages over the orders that have them).
 CREATE FUNCTION srv.dashboardxsucursal(fechainicio timestamp, fechafin timestamp, periodo integer, idcliente text,
     articulo text, idempresa text, sucursales text[])
 RETURNS TABLE ("Sucursal" text, "Pedidos" integer, "Nivel de Servicio" numeric, "Fill Rate" numeric, "OTIF" numeric,
@@ -60,8 +60,7 @@ LANGUAGE sql AS $$
     SELECT p."Sucursal", count(*)::integer,
         round(100.0 * sum(p."Completo a Tiempo") / count(*), 2), round(100.0 * sum(p."Completo en unidades") / count(*), 2),
         round(100.0 * sum(p."Completo a Tiempo" * p."Completo en unidades") / count(*), 2),
-        round(coalesce(sum(p."Dias Entrega Primera Visita"), 0)::numeric / count(*), 2),
-        round(coalesce(sum(p."Dias Entrega Completa"), 0)::numeric / count(*), 2),
+        round(coalesce(avg(p."Dias Entrega Primera Visita"), 0), 2), round(coalesce(avg(p."Dias Entrega Completa"), 0), 2),
         sum(p."Completo a Tiempo" * p."Completo en unidades")::integer,
         (count(*) - sum(p."Completo a Tiempo" * p."Completo en unidades"))::integer
     FROM srv.dashboardprincipal(fechainicio, fechafin, periodo, idcliente, articulo, idempresa, sucursales) p

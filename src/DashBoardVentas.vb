@@ -31,8 +31,8 @@ Public Class DashBoardVentas
     ''' </summary>
     Public Sub CargarInfo()
         miBackWorker.IniciarModal(2)
-        ' Any error from here on jumps to L0. L0 only closes the modal, so the form keeps whatever
-        ' Dibujar had drawn so far and shows no message.
+        ' Any error from here on jumps to L0. L0 closes the modal and shows the error; the form keeps
+        ' whatever Dibujar had drawn so far.
         On Error GoTo L0
         InicializarObjetos()
         GetInformacion()
@@ -43,6 +43,7 @@ Public Class DashBoardVentas
         Exit Sub
 L0:
         miBackWorker.CancelarModal()
+        MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     Private Sub InicializarObjetos()

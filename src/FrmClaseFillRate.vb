@@ -31,7 +31,7 @@ Public Class FrmClaseFillRate
                 cmd.Parameters(key).Direction = If(key = "@iError" Or key = "@msg", ParameterDirection.Output, ParameterDirection.Input)
             End If
         Next
-        Dim reader As SqlDataReader = cmd.ExecuteReader()
+        Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         Dim tbl As New DataTable()
         tbl.Load(reader)
 
@@ -142,14 +142,15 @@ MalEjecutado:
         Next
 
         ' Ejecutar reader y cargar múltiples tablas
-        Dim reader As SqlDataReader = cmd.ExecuteReader()
+        Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         Dim resultados As New List(Of DataTable)
         ' A Do loop always adds at least one table, even when the procedure returns no rows.
         Do
             Dim ds As New DataTable
             ds.Load(reader)
             resultados.Add(ds)
-            ' Load moves the reader on to the next result set, and closes it after the last one.
+            ' Load moves the reader on to the next result set, and closes it and its connection
+            ' after the last one.
         Loop While Not reader.IsClosed
 
         'Obtener los parámetros de salida

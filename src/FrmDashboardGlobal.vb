@@ -216,11 +216,12 @@ Public Class FrmDashboardGlobal
                 Dim aComplet_a_Tiempo As Integer = (From row In dtconsultas Where row.Field(Of Integer)("Completo a Tiempo") = 1).Count()
                 Dim aComplet_unidades As Integer = (From row In dtconsultas Where row.Field(Of Integer)("Completo en unidades") = 1).Count()
                 Dim aComplet_unidades_tiempo As Integer = (From row In dtconsultas Where row.Field(Of Integer)("Completo a Tiempo") = 1 AndAlso row.Field(Of Integer)("Completo en unidades") = 1).Count()
-                ' Rows with a null day count are left out of the sum, but the averages below still
-                ' divide by every row, so those rows count as zero days. For example, 10 days over
-                ' 2 of 4 rows gives 10 / 4 = 2.5.
+                ' Rows with a null day count are left out of both the sum and the count that the
+                ' averages below divide by. For example, 10 days over 2 of 4 rows gives 10 / 2 = 5.
                 Dim sumaDiasPrimeraEntrega As Integer = (From row In dtconsultas Where Not IsDBNull(row.Field(Of Object)("Dias Entrega Primera Visita")) Select Convert.ToInt32(row.Field(Of Object)("Dias Entrega Primera Visita"))).Sum()
                 Dim sumaDiasEntregaCompleta As Integer = (From row In dtconsultas Where Not IsDBNull(row.Field(Of Object)("Dias Entrega Completa")) Select Convert.ToInt32(row.Field(Of Object)("Dias Entrega Completa"))).Sum()
+                Dim filasPrimeraEntrega As Integer = (From row In dtconsultas Where Not row.IsNull("Dias Entrega Primera Visita")).Count()
+                Dim filasEntregaCompleta As Integer = (From row In dtconsultas Where Not row.IsNull("Dias Entrega Completa")).Count()
 
                 'Nivel de servicio
                 Dim porcentajeNeSe As Double = (aComplet_a_Tiempo / dtconsultas.Rows.Count) * 100
@@ -229,10 +230,10 @@ Public Class FrmDashboardGlobal
                 'OTIF
                 Dim porcentajeOtif As Double = (aComplet_unidades_tiempo / dtconsultas.Rows.Count) * 100
                 'Promedio Primera visita
-                Dim diasPrimeraVisita As Integer = (sumaDiasPrimeraEntrega / dtconsultas.Rows.Count)
+                Dim diasPrimeraVisita As Integer = If(filasPrimeraEntrega = 0, 0, sumaDiasPrimeraEntrega / filasPrimeraEntrega)
                 ' Assigning the Double to an Integer rounds to the nearest even number, so 2.5
                 ' shows as 2 and 3.5 as 4.
-                Dim diasCompletoTiempo As Integer = (sumaDiasEntregaCompleta / dtconsultas.Rows.Count)
+                Dim diasCompletoTiempo As Integer = If(filasEntregaCompleta = 0, 0, sumaDiasEntregaCompleta / filasEntregaCompleta)
 
 
                 lbl_NeSe.Text = porcentajeNeSe.ToString("N2") & "%"
@@ -450,6 +451,7 @@ Public Class FrmDashboardGlobal
         parametros.Add("@Sucursales", SucursalesSelec)
         parametros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         parametros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
+        If lb1.SelectedValue Is Nothing Then MsgBox("Selecciona una Empresa.", MsgBoxStyle.Exclamation, Me.Text) : Exit Sub
         parametros.Add("@idEmpresa", lb1.SelectedValue.ToString())
         parametros.Add("@iError", 0)
         parametros.Add("@msg", "")
@@ -490,6 +492,7 @@ Public Class FrmDashboardGlobal
         parametros.Add("@Sucursales", SucursalesSelec)
         parametros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         parametros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
+        If lb1.SelectedValue Is Nothing Then MsgBox("Selecciona una Empresa.", MsgBoxStyle.Exclamation, Me.Text) : Exit Sub
         parametros.Add("@idEmpresa", lb1.SelectedValue.ToString())
         parametros.Add("@iError", 0)
         parametros.Add("@msg", "")

@@ -14,7 +14,7 @@ Public Class FrmModal_Vehiculo
     Private Sub cmdCancelar_Click(sender As Object, e As EventArgs) Handles cmdCancelar.Click
         nombrV = "SIN SELECCION"
         idVehiculo = -1
-        idLargo = "SIN SELECCIOn"
+        idLargo = "SIN SELECCION"
         Me.Close()
     End Sub
 

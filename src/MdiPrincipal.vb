@@ -90,7 +90,7 @@ Public Class MdiPrincipal
 
     ''' <summary>
     ''' Group names are trimmed and upper-cased before comparing, so case or padding in "Grupo" does
-    ''' not matter. This only hides panels, never shows them.
+    ''' not matter, and a null group matches none. This only hides panels, never shows them.
     ''' </summary>
     Public Sub CargaMenu()
         Dim ibuscaFinanfa As Boolean = False
@@ -98,7 +98,7 @@ Public Class MdiPrincipal
         Dim ibuscaRh As Boolean = False
 
         For Each row As DataRow In Glb_dtAccesos_Perfil.Rows
-            Select Case UCase(Trim(row("Grupo")))
+            Select Case UCase(Trim(row("Grupo").ToString))
                 Case "FINANZAS"
                     ibuscaFinanfa = True
                 Case "DASHBOARDS"
@@ -198,7 +198,7 @@ Public Class MdiPrincipal
         ' Every finance report button sets Glb_sURL_Rpts and then opens the same viewer form. The
         ' URL must be set first because the form is created inside CambiarTab. The E parameter is
         ' always sent empty.
-        Glb_sURL_Rpts = "http://reportes.example:8081/app_Reportes/modulos/contabilidad/conta-edoresultadosxsucursal.php?I=" & Glb_Usuario & "&E=" & "&G=" & Glb_GrupoUsuario
+        Glb_sURL_Rpts = "http://reportes.example:8081/app_Reportes/modulos/contabilidad/conta-edoresultados.php?I=" & Glb_Usuario & "&E=" & "&G=" & Glb_GrupoUsuario
         CambiarTab("FrmRptsFinanzas")
     End Sub
 

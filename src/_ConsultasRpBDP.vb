@@ -24,7 +24,7 @@ Public Class _ConsultasRpBDP
                 Cm.Parameters(param).Direction = If(param = "@iError" Or param = "@msg", ParameterDirection.Output, ParameterDirection.Input)
             End If
         Next
-        Dim Rs As SqlDataReader = Cm.ExecuteReader()
+        Dim Rs As SqlDataReader = Cm.ExecuteReader(CommandBehavior.CloseConnection)
         Dim dt As New DataTable
         dt.Load(Rs)
 

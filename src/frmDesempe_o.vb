@@ -661,7 +661,7 @@ Public Class frmDesempeño
     End Sub
     Dim vengodelpicker As Boolean
     Private Sub CmbMes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbMes.SelectedIndexChanged
-        If vengodelpicker = True Then
+        If vengodelpicker = True And dtFechaFin.Value.Month = NumeroMes(CmbMes.Text) Then
         Else
             If iOpCbo <= 0 Then Exit Sub
             If Len(Trim(CmbMes.Text)) <= 0 Then CmbMes.Text = Now.Month
@@ -709,6 +709,7 @@ Public Class frmDesempeño
 
         Dim sr As New System.IO.StreamReader(wc.OpenRead(url))
         Dim contenido As String = sr.ReadToEnd()
+        sr.Close() : wc.Dispose()
         Dim divTabla As String = ""
         Dim encabezado As String = ""
         Dim divPlan As String = ""
@@ -716,7 +717,7 @@ Public Class frmDesempeño
 
         Select Case SNTab
             Case "Vendedores"
-                If dgvDesempeño.Rows.Count = 0 Then MessageBox.Show("Porfavor, realice su consulta primero") : Exit Sub
+                If dgvDesempeño.Rows.Count = 0 Then miBackWorker.CancelarModal() : MessageBox.Show("Porfavor, realice su consulta primero") : Exit Sub
                 divPlan += " <th scope = ""col"" > </th>  "
                 divPlan += " <th scope = ""col"" style="" text-align:Right""> PLAN: </th> "
                 divPlan += " <th scope = ""col"" style="" text-align:Right"" >$#sumObj </th>  "
@@ -789,7 +790,7 @@ Public Class frmDesempeño
 
                     divTabla += "<td>" + bcol2 + "</td>" + "<td style=""text-align:Right""> " + FormatNumber(bcol3, 2) + "</td>" + "<td style=""text-align:Right""> " + FormatNumber(bcol4, 2)
 
-                    If CInt(bcol5) < 0 Then
+                    If CDbl(bcol5) < 0 Then
                         divTabla += "</td><td style=""text-align:Right; color:#FF0000 "" > " + FormatNumber(bcol5, 2)
                     Else
                         divTabla += "</td><td style=""text-align:Right""> " + FormatNumber(bcol5, 2)
@@ -820,7 +821,7 @@ Public Class frmDesempeño
                 End If
             ' Both the client and the invoice level export the client grid.
             Case "Clientes", "Facturas"
-                If dgvDesempeñoClientes.Rows.Count = 0 Then MessageBox.Show("Porfavor, realice su consulta primero") : Exit Sub
+                If dgvDesempeñoClientes.Rows.Count = 0 Then miBackWorker.CancelarModal() : MessageBox.Show("Porfavor, realice su consulta primero") : Exit Sub
                 divPlan += " <th scope = ""col"" style="" text-align:Right"" > </th>  "
                 divPlan += " <th scope = ""col"" style="" text-align:Right"">Total:  $#sumReal</th>  "
                 contenido = Replace(contenido, "$#Plan", divPlan, 1)
@@ -1074,13 +1075,17 @@ L2:
         Ven = dgvDesempeño.Rows(index).Cells("Nombre de Vendedor").Value.ToString
         idVen_Sel = dgvDesempeño.Rows(index).Cells("IDVendedor").Value.ToString
         idSuc_Sel = dgvDesempeño.Rows(index).Cells(" ").Value.ToString
+        cambiartab("Bajar")
         CargarGridDet1()
-        ' Stops when the seller has no clients, leaving the tab unchanged.
+        ' Stops on the client tab when the seller has no clients.
         If dgvDesempeñoClientes.Rows.Count = 0 Then Exit Sub
         idCli_Sel = dgvDesempeñoClientes.Rows(0).Cells("IdCliente").Value.ToString
         Cli_Sel = dgvDesempeñoClientes.Rows(0).Cells("Nombre").Value.ToString
         dgvDesempeñoClientes.Rows(0).Selected = True
+        SNTab = "Facturas"
         CargarGridDet2()
+        ' Stops there too when that client has no invoices in the month.
+        If dtDesempeñoFacturas.Rows.Count = 0 Then Me.Cursor = Cursors.Default : Exit Sub
 
         Movimiento_Sel = dgvDesempeñoFactura.Rows(0).Cells("Origen").Value.ToString
         dgvDesempeñoFactura.Rows(0).Selected = True
@@ -1105,6 +1110,10 @@ L2:
                     TabControl1.SelectTab(TabVendedores)
                     SNTab = "Vendedores"
                     Ven = ""
+                    ' Back on the plan no seller is picked, and the export reads the plan's real
+                    ' total, which the lower levels overwrote in RealRegion.
+                    idVen_Sel = ""
+                    RealRegion = dgvlabels(4, 0).Value
                 Case "Articulo"
                     TabControl1.SelectTab(TabClientes)
                     SNTab = "Facturas"
@@ -1197,10 +1206,10 @@ L2:
 
     Private Sub dgvDesempeñoFactura_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDesempeñoFactura.CellDoubleClick
 
-        miBackWorker.IniciarModal(2)
-        cambiartab("Bajar")
         Dim index As Integer = e.RowIndex
         If index < 0 Then Exit Sub
+        miBackWorker.IniciarModal(2)
+        cambiartab("Bajar")
         Me.Cursor = Cursors.WaitCursor
         Movimiento_Sel = dgvDesempeñoFactura.Rows(index).Cells("Origen").Value.ToString
         CargarGridDet3()
@@ -1209,9 +1218,8 @@ L2:
     End Sub
 
     Public Sub RellenarListaRegiones(ByVal Lista As ListBox)
-        ' Errors continue at the next statement, so a failed query can leave the list empty or
-        ' partly filled.
-        On Error Resume Next
+        ' Any error jumps to L2, which shows it; the list keeps the items added before it.
+        On Error GoTo L2
         Dim sSql As String = ""
         Dim regionName As String
 
@@ -1241,7 +1249,7 @@ L2:
     End Sub
 
     Public Sub RellenarListaZonas(ByVal Lista As ListBox)
-        On Error Resume Next
+        On Error GoTo L2
         Dim sSql As String = ""
         Dim zonaName As String
 

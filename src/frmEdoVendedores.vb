@@ -208,6 +208,7 @@ Public Class frmEdoVendedores
     e.CellBounds.Top + 2,
     e.CellBounds.Right,
     e.CellBounds.Top + 2)
+            boderPen.Dispose()
             e.Handled = True
         End If
     End Sub
@@ -569,46 +570,50 @@ Public Class frmEdoVendedores
         dr = _consReportes.REP_SP_RPT_VENTAS_DIARIAS_DET_EDO(dtVtsSegmentos, dtVtsCanales, dtVtsZonas, dtVtsSucursales, "", "MXN",
 Pub_FechayHora_Str(dtFechaInicio.Value, 1),
 Pub_FechayHora_Str(dtFechaFin.Value, 2))
+        Try
 
-        dtInfoVts = New DataTable("dtInfoVts")
+            dtInfoVts = New DataTable("dtInfoVts")
 
 
-        CrearDtTempDiasPago()
-        dtInfoVts.Rows.Clear()
-        If dr.HasRows Then
-            While dr.Read
-                RowTemDetalle = dtInfoVts.NewRow
-                RowTemDetalle("Movimiento_Fact") = Trim(dr("Movimiento_Fact"))
-                RowTemDetalle("Movimiento_ReFact") = Trim(dr("Movimiento_ReFact"))
-                RowTemDetalle("TipoDocto") = Trim(dr("TipoDocto"))
-                RowTemDetalle("Sucursal") = Trim(dr("Sucursal"))
-                RowTemDetalle("Id_Zona") = Trim(dr("Id_Zona"))
-                RowTemDetalle("Zona") = Trim(dr("Zona"))
-                RowTemDetalle("Fecha_Fact") = Format(dr("Fecha_Fact"), "dd/MM/yyyy")
-                RowTemDetalle("Fecha_ReFact") = Format(dr("Fecha_ReFact"), "dd/MM/yyyy")
-                RowTemDetalle("ID_Vendedor") = Trim(dr("ID_Vendedor"))
-                RowTemDetalle("Vendedor") = Trim(dr("Vendedor"))
-                RowTemDetalle("Folio") = Trim(dr("Folio"))
-                RowTemDetalle("ID_Cliente") = Trim(dr("ID_Cliente"))
-                RowTemDetalle("Cliente") = Trim(dr("Cliente"))
-                RowTemDetalle("Articulo") = Trim(dr("Articulo"))
-                RowTemDetalle("ArticuloR") = Trim(dr("ArticuloR"))
-                RowTemDetalle("Descripcion") = Trim(dr("Descripcion"))
-                ' DataTable column lookup ignores case, so "Litros" finds the "litros" column.
-                RowTemDetalle("Litros") = FormatNumber(dr("Litros"), 2)
-                RowTemDetalle("Importe_sin_IVA") = FormatNumber(dr("Importe_sin_IVA"), 2)
-                RowTemDetalle("Importe_con_IVA") = FormatNumber(dr("Importe_con_IVA"), 2)
-                RowTemDetalle("Costo") = dr("Importe_Costo")
-                RowTemDetalle("Margen") = dr("Margen")
-                RowTemDetalle("CostoC") = dr("Importe_CostoC")
-                RowTemDetalle("MargenC") = dr("MargenC")
-                RowTemDetalle("GastoTT") = dr("GastoTT")
-                dtInfoVts.Rows.Add(RowTemDetalle)
+            CrearDtTempDiasPago()
+            dtInfoVts.Rows.Clear()
+            If dr.HasRows Then
+                While dr.Read
+                    RowTemDetalle = dtInfoVts.NewRow
+                    RowTemDetalle("Movimiento_Fact") = Trim(dr("Movimiento_Fact"))
+                    RowTemDetalle("Movimiento_ReFact") = Trim(dr("Movimiento_ReFact"))
+                    RowTemDetalle("TipoDocto") = Trim(dr("TipoDocto"))
+                    RowTemDetalle("Sucursal") = Trim(dr("Sucursal"))
+                    RowTemDetalle("Id_Zona") = Trim(dr("Id_Zona"))
+                    RowTemDetalle("Zona") = Trim(dr("Zona"))
+                    RowTemDetalle("Fecha_Fact") = Format(dr("Fecha_Fact"), "dd/MM/yyyy")
+                    RowTemDetalle("Fecha_ReFact") = Format(dr("Fecha_ReFact"), "dd/MM/yyyy")
+                    RowTemDetalle("ID_Vendedor") = Trim(dr("ID_Vendedor"))
+                    RowTemDetalle("Vendedor") = Trim(dr("Vendedor"))
+                    RowTemDetalle("Folio") = Trim(dr("Folio"))
+                    RowTemDetalle("ID_Cliente") = Trim(dr("ID_Cliente"))
+                    RowTemDetalle("Cliente") = Trim(dr("Cliente"))
+                    RowTemDetalle("Articulo") = Trim(dr("Articulo"))
+                    RowTemDetalle("ArticuloR") = Trim(dr("ArticuloR"))
+                    RowTemDetalle("Descripcion") = Trim(dr("Descripcion"))
+                    ' DataTable column lookup ignores case, so "Litros" finds the "litros" column.
+                    RowTemDetalle("Litros") = FormatNumber(dr("Litros"), 2)
+                    RowTemDetalle("Importe_sin_IVA") = FormatNumber(dr("Importe_sin_IVA"), 2)
+                    RowTemDetalle("Importe_con_IVA") = FormatNumber(dr("Importe_con_IVA"), 2)
+                    RowTemDetalle("Costo") = dr("Importe_Costo")
+                    RowTemDetalle("Margen") = dr("Margen")
+                    RowTemDetalle("CostoC") = dr("Importe_CostoC")
+                    RowTemDetalle("MargenC") = dr("MargenC")
+                    RowTemDetalle("GastoTT") = dr("GastoTT")
+                    dtInfoVts.Rows.Add(RowTemDetalle)
 
-                dcantidad += dr("Cantidad")
-                dLts += dr("Litros")
-            End While
-        End If
+                    dcantidad += dr("Cantidad")
+                    dLts += dr("Litros")
+                End While
+            End If
+        Finally
+            dr.Close()
+        End Try
     End Sub
     Public Sub CrearDtTempDiasPago()
         dtInfoVts.Columns.Add("Movimiento_Fact", GetType(String))
@@ -753,6 +758,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
     Private DataT4 As DataTable
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         miBackWorker.CancelarModal()
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     Private Sub TablaEstadoResultados(parameters As Object)
@@ -824,7 +830,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
                         ' Columns 2, 5, 8… hold the value in the column to their left divided by
                         ' that column's value in row 1. For example, 250 over 1000 gives 0.25,
                         ' which is shown as "25 %". Row 0 keeps its own value. A zero divisor
-                        ' throws DivideByZeroException on the worker.
+                        ' throws DivideByZeroException on the worker, and RunWorkerCompleted shows it.
                         If newcolumns2.Any(Function(num) num = dtEstado.Columns.IndexOf(cell)) Then
                             Dim divisor As Decimal = dtEstado.Rows(1)(dtEstado.Columns.IndexOf(cell) - 1)
                             Dim dividendo As Decimal = dtEstado.Rows(row.Table.Rows.IndexOf(row))(dtEstado.Columns.IndexOf(cell) - 1)

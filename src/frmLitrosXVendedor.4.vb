@@ -219,10 +219,9 @@ ErrConAzonasT:
                 zonaM = Datos.First().Zona.ToString
             End If
 
-            ' Zero doubles as "not set yet" for the worst tracker. With group sums 120, 0, 80 the
-            ' worst goes 120, then 0, then 80, so a group that sums to exactly 0 is replaced by
-            ' the next one.
-            If ltst2 = 0.0 Then
+            ' The first group sets the worst tracker; a later group replaces it only with fewer
+            ' litres. With group sums 120, 0, 80 the worst goes 120, then 0, and stays 0.
+            If zonaS = "" Then
                 ltst2 = lts
                 zonaS = Datos.First().Zona.ToString
             ElseIf ltst2 > lts Then
@@ -242,9 +241,10 @@ ErrConAzonasT:
         lblLtsMejorZona.Text = ltst.ToString("N2") & " Lts"
         lblPeorZona.Text = zonaS
         lblLtsPeorZona.Text = ltst2.ToString("N2") & " Lts"
-        ' With no groups the sort is skipped and dgvZonasT is not cleared, so the totals row from
-        ' the previous query stays.
+        ' With no groups the sort is skipped and only the totals row of the previous query is
+        ' cleared.
         If dgvZonas.Rows.Count = 0 Then
+            dgvZonasT.Rows.Clear()
         Else
             ' Column 2 is litres. The grid is sorted before the caller walks it, so chart points
             ' come out in descending litre order.
@@ -273,7 +273,7 @@ ErrConAzonasT:
                          Litros = x.Field(Of Double)("Litros"), _
                          ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"), _
                          ImpConIVA = x.Field(Of Double)("Importe_con_IVA") _
-                         Where Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "" And (Id_Zona = s_Id_ZonaSel Or s_Id_ZonaSel = "")
+                         Where Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "" And (Id_Zona = s_Id_ZonaSel Or s_Id_ZonaSel = "TODAS" Or s_Id_ZonaSel = "")
 
         Dim Group = datoszonas.GroupBy(Function(C) C.Sucursal)
 
@@ -301,9 +301,9 @@ ErrConAzonasT:
                 sucursalM = Datos.First().Sucursal.ToString
             End If
 
-            ' Same rule as the zone view: a branch summing to 0 litres is overwritten by the next
-            ' branch, and a later 0 resets the tracker again.
-            If ltst2 = 0.0 Then
+            ' Same rule as the zone view: the first branch sets the worst, and only a branch with
+            ' fewer litres replaces it.
+            If ZsucursalS = "" Then
                 ltst2 = lts
                 ZsucursalS = Datos.First().Sucursal.ToString
             ElseIf ltst2 > lts Then
@@ -323,6 +323,7 @@ ErrConAzonasT:
         lblltsPeorSucursal.Text = ltst2.ToString("N2") & " Lts"
 
         If dgvSucursales.Rows.Count = 0 Then
+            dgvSucursalest.Rows.Clear()
         Else
             dgvSucursales.Sort(dgvSucursales.Columns(1), System.ComponentModel.ListSortDirection.Descending)
 

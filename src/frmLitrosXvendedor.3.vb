@@ -197,51 +197,55 @@ Partial Public Class frmLitrosXvendedor
         Dim dTotalLitros As Decimal = 0
 
         dr = Conexiones.REP_SP_RPT_VENTAS_DIARIAS_DET(dtVtsSegmentos, dtVtsCanales, dtVtsZonas, dtVtsSucursales, "", "MXN", Pub_FechayHora_Str(dtFechaInicio.Value, 1), Pub_FechayHora_Str(dtFechaFin.Value, 2))
-        ' A new table is built on every load because CrearDtTempDiasPago adds columns by name.
-        ' Running it twice on the same table would throw DuplicateNameException.
-        dtInfoVts = New DataTable("dtInfoVts")
-        CrearDtTempDiasPago()
+        Try
+            ' A new table is built on every load because CrearDtTempDiasPago adds columns by name.
+            ' Running it twice on the same table would throw DuplicateNameException.
+            dtInfoVts = New DataTable("dtInfoVts")
+            CrearDtTempDiasPago()
 
-        dtInfoVts.Rows.Clear()
+            dtInfoVts.Rows.Clear()
 
 
-        ' With no rows, dtInfoVts stays empty but still has its columns.
-        If dr.HasRows Then
-            While dr.Read()
-                RowTemDetalle = dtInfoVts.NewRow()
-                RowTemDetalle("Movimiento_Fact") = Trim(dr("Movimiento_Fact"))
-                RowTemDetalle("Movimiento_ReFact") = Trim(dr("Movimiento_ReFact"))
-                RowTemDetalle("TipoDocto") = Trim(dr("TipoDocto"))
-                RowTemDetalle("Sucursal") = Trim(dr("Sucursal"))
-                RowTemDetalle("Id_Zona") = Trim(dr("Id_Zona"))
-                RowTemDetalle("Zona") = Trim(dr("Zona"))
-                RowTemDetalle("Fecha_Fact") = Format(dr("Fecha_Fact"), "dd/MM/yyyy")
-                RowTemDetalle("Fecha_ReFact") = Format(dr("Fecha_ReFact"), "dd/MM/yyyy")
-                RowTemDetalle("ID_Vendedor") = Trim(dr("ID_Vendedor"))
-                RowTemDetalle("Vendedor") = Trim(dr("Vendedor"))
-                RowTemDetalle("Folio") = Trim(dr("Folio"))
-                RowTemDetalle("ID_Cliente") = Trim(dr("ID_Cliente"))
-                RowTemDetalle("Cliente") = Trim(dr("Cliente"))
-                RowTemDetalle("Articulo") = Trim(dr("Articulo"))
-                RowTemDetalle("ArticuloR") = Trim(dr("ArticuloR"))
-                RowTemDetalle("Descripcion") = Trim(dr("Descripcion"))
-                ' The row lookup falls back to a case-insensitive match, so "Litros" resolves to
-                ' the "litros" column.
-                RowTemDetalle("Litros") = FormatNumber(dr("Litros"), 2)
-                RowTemDetalle("Importe_sin_IVA") = FormatNumber(dr("Importe_sin_IVA"), 2)
-                RowTemDetalle("Importe_con_IVA") = FormatNumber(dr("Importe_con_IVA"), 2)
-                ' Cost and margin are copied without formatting. The C variants go into string
-                ' columns.
-                RowTemDetalle("Costo") = dr("Importe_Costo")
-                RowTemDetalle("Margen") = dr("Margen")
-                RowTemDetalle("CostoC") = dr("Importe_CostoC")
-                RowTemDetalle("MargenC") = dr("MargenC")
+            ' With no rows, dtInfoVts stays empty but still has its columns.
+            If dr.HasRows Then
+                While dr.Read()
+                    RowTemDetalle = dtInfoVts.NewRow()
+                    RowTemDetalle("Movimiento_Fact") = Trim(dr("Movimiento_Fact"))
+                    RowTemDetalle("Movimiento_ReFact") = Trim(dr("Movimiento_ReFact"))
+                    RowTemDetalle("TipoDocto") = Trim(dr("TipoDocto"))
+                    RowTemDetalle("Sucursal") = Trim(dr("Sucursal"))
+                    RowTemDetalle("Id_Zona") = Trim(dr("Id_Zona"))
+                    RowTemDetalle("Zona") = Trim(dr("Zona"))
+                    RowTemDetalle("Fecha_Fact") = Format(dr("Fecha_Fact"), "dd/MM/yyyy")
+                    RowTemDetalle("Fecha_ReFact") = Format(dr("Fecha_ReFact"), "dd/MM/yyyy")
+                    RowTemDetalle("ID_Vendedor") = Trim(dr("ID_Vendedor"))
+                    RowTemDetalle("Vendedor") = Trim(dr("Vendedor"))
+                    RowTemDetalle("Folio") = Trim(dr("Folio"))
+                    RowTemDetalle("ID_Cliente") = Trim(dr("ID_Cliente"))
+                    RowTemDetalle("Cliente") = Trim(dr("Cliente"))
+                    RowTemDetalle("Articulo") = Trim(dr("Articulo"))
+                    RowTemDetalle("ArticuloR") = Trim(dr("ArticuloR"))
+                    RowTemDetalle("Descripcion") = Trim(dr("Descripcion"))
+                    ' The row lookup falls back to a case-insensitive match, so "Litros" resolves to
+                    ' the "litros" column.
+                    RowTemDetalle("Litros") = FormatNumber(dr("Litros"), 2)
+                    RowTemDetalle("Importe_sin_IVA") = FormatNumber(dr("Importe_sin_IVA"), 2)
+                    RowTemDetalle("Importe_con_IVA") = FormatNumber(dr("Importe_con_IVA"), 2)
+                    ' Cost and margin are copied without formatting. The C variants go into string
+                    ' columns.
+                    RowTemDetalle("Costo") = dr("Importe_Costo")
+                    RowTemDetalle("Margen") = dr("Margen")
+                    RowTemDetalle("CostoC") = dr("Importe_CostoC")
+                    RowTemDetalle("MargenC") = dr("MargenC")
 
-                dtInfoVts.Rows.Add(RowTemDetalle)
-                itotalVentas = itotalVentas + dr("Cantidad")
-                dTotalLitros = dTotalLitros + dr("Litros")
-            End While
-        End If
+                    dtInfoVts.Rows.Add(RowTemDetalle)
+                    itotalVentas = itotalVentas + dr("Cantidad")
+                    dTotalLitros = dTotalLitros + dr("Litros")
+                End While
+            End If
+        Finally
+            dr.Close()
+        End Try
     End Sub
 
     Private Sub BtnBuscaClienteConsulta_Click(sender As System.Object, e As System.EventArgs) Handles BtnBuscaClienteConsulta.Click

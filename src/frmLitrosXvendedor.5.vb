@@ -318,8 +318,8 @@ Partial Public Class frmLitrosXvendedor
 
     Private Sub dgvSucursales_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvSucursales.CellDoubleClick
 
-        ' Any runtime error jumps to errores, which only restores the cursor and closes the modal.
-        ' The error is not shown.
+        ' Any runtime error jumps to errores, which restores the cursor, closes the modal and shows
+        ' the error.
         On Error GoTo errores
         miBackWorker.IniciarModal(2)
         ' Cleared before reading the row, so a failed drill-down leaves no stale branch or seller.
@@ -372,6 +372,7 @@ Partial Public Class frmLitrosXvendedor
 errores:
         Cursor = Cursors.Default
         miBackWorker.CancelarModal()
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     Private Sub dgvvendedores_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvvendedores.CellDoubleClick
@@ -435,6 +436,7 @@ errores:
 errores:
         Cursor = Cursors.Default
         miBackWorker.CancelarModal()
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
 
     End Sub
 
@@ -505,6 +507,7 @@ errores:
 errores:
         Cursor = Cursors.Default
         miBackWorker.CancelarModal()
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
 
     End Sub
 
@@ -564,6 +567,7 @@ errores:
 
 errores:
         Cursor = Cursors.Default
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
 End Class

@@ -7,10 +7,11 @@ Partial Public Class frmLitrosXvendedor
     Inherits System.Windows.Forms.Form
 
     Private Sub dgvFacturas_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvFacturas.CellDoubleClick
-        ' Any error jumps to L1, which only closes the modal. A failed download, a null date or a
-        ' non-numeric amount ends the method silently.
+        ' Any error jumps to L1, which closes the reader and the modal and shows the error: a failed
+        ' download, a null date or a non-numeric amount.
         On Error GoTo L1
         Me.miBackWorker.IniciarModal(2)
+        Dim dr As SqlDataReader = Nothing
 
         If dgvFacturas.Columns(e.ColumnIndex).Name = "ColMovimiento" Then
             Dim direccion As String = New Uri(New Uri(Reflection.Assembly.GetExecutingAssembly().Location), My.Settings.URL_PlantillaFactura).AbsoluteUri
@@ -18,6 +19,7 @@ Partial Public Class frmLitrosXvendedor
             Dim sr As StreamReader
             sr = New StreamReader(webclient.OpenRead(direccion))
             Dim Texto As String = sr.ReadToEnd()
+            sr.Close() : webclient.Dispose()
 
             Dim iRows As Integer
             Dim usuario As String
@@ -31,7 +33,7 @@ Partial Public Class frmLitrosXvendedor
             Dim articulo, unidadvta, descripcion2, c_claveprodserv, c_claveunidad, cantidad, precioventa, descuentoart, impuesto, impuestoart, subtotalart, importeart As String
             Dim subtotal, impuestos, impuestosret, descuentos, total, Totalrenglones, caso, Serviciotaller, Mecanico, Cfdi_TipoRelacion As String
 
-            iRows = dgvFacturas.CurrentRow.Index
+            iRows = e.RowIndex
             Cursor.Current = Cursors.WaitCursor
 
 
@@ -39,7 +41,7 @@ Partial Public Class frmLitrosXvendedor
                 usuario = dgvFacturas.Rows(iRows).Cells("ColMovimiento").Value
 
 
-                Dim dr As SqlDataReader = Conexiones.SP_ReporteCFDI_33_A(usuario)
+                dr = Conexiones.SP_ReporteCFDI_33_A(usuario)
 
 
                 ' The reader returns one row per invoice line. Header fields are overwritten on
@@ -232,7 +234,9 @@ Partial Public Class frmLitrosXvendedor
         End If
 
 L1:
+        If dr IsNot Nothing Then dr.Close()
         Me.miBackWorker.CancelarModal()
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
 
     End Sub
     Sub AbrirEnNavegador(ByVal target As String)    'ABRIR el archivo en el navegador

@@ -342,13 +342,13 @@ Partial Public Class frmLitrosXvendedor
 
 
     ''' <summary>
-    ''' Grids and charts are mutually exclusive. Unchecking ChkGrid here raises
-    ''' ChkGrid_CheckedChanged, which runs before the panels below are set. At most one of the
-    ''' two boxes stays checked.
+    ''' Grids and charts are mutually exclusive. Checking this box unchecks ChkGrid, which raises
+    ''' ChkGrid_CheckedChanged before the panels below are set. At most one of the two boxes stays
+    ''' checked, and it is the one just checked.
     ''' </summary>
     Private Sub ChkGrafica_CheckedChanged(sender As Object, e As EventArgs) Handles ChkGrafica.CheckedChanged
 
-        If ChkGrid.Checked = True Then
+        If ChkGrafica.Checked And ChkGrid.Checked = True Then
             ChkGrid.Checked = False
         End If
 
@@ -363,11 +363,11 @@ Partial Public Class frmLitrosXvendedor
     End Sub
 
     ''' <summary>
-    ''' This mirrors ChkGrafica_CheckedChanged on Panel1. Unchecking ChkGrafica re-enters its
-    ''' handler before the lines below run.
+    ''' This mirrors ChkGrafica_CheckedChanged on Panel1. Checking this box unchecks ChkGrafica,
+    ''' whose handler runs before the lines below.
     ''' </summary>
     Private Sub ChkGrid_CheckedChanged(sender As Object, e As EventArgs) Handles ChkGrid.CheckedChanged
-        If Me.ChkGrafica.Checked = True Then
+        If ChkGrid.Checked And Me.ChkGrafica.Checked = True Then
             Me.ChkGrafica.Checked = False
         End If
 

@@ -72,26 +72,34 @@ Public Class DesempenoTests
     End Sub
 
     <Fact>
-    Public Sub Doble_clic_baja_a_clientes_facturas_y_articulos_y_Anterior_sube()
+    Public Sub Doble_clic_baja_por_clientes_y_facturas_hasta_articulos_y_Anterior_sube()
         Using frm = AbrirPlan()
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
             Invocar(frm, "dgvDesempeño_CellDoubleClick", New DataGridViewCellEventArgs(2, 0))
             Dim tabs = Ctl(Of TabControl)(frm, "TabControl1")
-            Assert.Equal("TabClientes", tabs.SelectedTab.Name)
+            Assert.Equal("TabArticulo", tabs.SelectedTab.Name)
             ' ANA's clients up to day 20 (the day-25 invoice is left out), then the first one's invoices.
-            Assert.Equal({"ABARROTES UNO|900", "TALLER DOS|300"}, Ctl(Of DataGridView)(frm, "dgvDesempeñoClientes").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(2).Value))
+            Dim clientes = Ctl(Of DataGridView)(frm, "dgvDesempeñoClientes")
+            Assert.Equal({"ABARROTES UNO|900", "TALLER DOS|300"}, clientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(2).Value))
+            Assert.False(clientes.Columns(0).Visible)
             Assert.Equal("Objetivo: 1000,  Total Mes: " & FormatNumber(1200, -1), Ctl(Of Label)(frm, "lblObjetivoClientes").Text)
             Dim facturas = Ctl(Of DataGridView)(frm, "dgvDesempeñoFactura")
             Assert.Equal("D3F1", facturas.Rows.Cast(Of DataGridViewRow).Single().Cells("Origen").Value)
-            Invocar(frm, "dgvDesempeñoFactura_CellDoubleClick", New DataGridViewCellEventArgs(1, 0))
-            Assert.Equal("TabArticulo", tabs.SelectedTab.Name)
             Dim articulos = Ctl(Of DataGridView)(frm, "dgvDesempeñoArticulo")
             Assert.Equal({"D3-ACE", "D3-ANT"}, articulos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
+            Assert.Equal("C2", articulos.Columns(3).DefaultCellStyle.Format)
             ' The line's cost 45,000 on 200 units at 300 (amount 60,000): unit cost 225, margin 25%.
             Assert.Equal({225.0, 0.25}, {CDbl(articulos(3, 0).Value), CDbl(articulos(5, 0).Value)})
             Dim anterior = Ctl(Of Button)(frm, "btnAnterior")
             anterior.PerformClick()
             Assert.Equal("TabClientes", tabs.SelectedTab.Name)
+            ' A double click on the invoices' header row stays on the clients, with no modal left.
+            Invocar(frm, "dgvDesempeñoFactura_CellDoubleClick", New DataGridViewCellEventArgs(1, -1))
+            Assert.Equal("TabClientes", tabs.SelectedTab.Name)
+            Assert.DoesNotContain("Cargando", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Text))
+            Invocar(frm, "dgvDesempeñoFactura_CellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+            Assert.Equal("TabArticulo", tabs.SelectedTab.Name)
+            anterior.PerformClick()
             anterior.PerformClick()
             Assert.Equal("TabVendedores", tabs.SelectedTab.Name)
             Assert.False(anterior.Enabled)
@@ -115,7 +123,14 @@ Public Class DesempenoTests
                                                           Ctl(Of Button)(dlg, "btnEnviar").PerformClick()
                                                       End Sub)
         Using frm = AbrirPlan(), d As New Dialogos(manejador:=elegir)
+            Ctl(Of Button)(frm, "Button1").PerformClick()
+            Assert.Equal({"Porfavor, realice su consulta primero"}, d.Textos)
+            Assert.DoesNotContain("Cargando", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Text))
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
+            ' Down to ANA's articles and back: the report keeps the plan's totals.
+            Invocar(frm, "dgvDesempeño_CellDoubleClick", New DataGridViewCellEventArgs(2, 0))
+            Ctl(Of Button)(frm, "btnAnterior").PerformClick()
+            Ctl(Of Button)(frm, "btnAnterior").PerformClick()
             Ctl(Of Button)(frm, "Button1").PerformClick()
             nombre = "Desempeño" & Mes.Year & Ctl(Of ComboBox)(frm, "CmbMes").Text & ".HTML"
             Assert.Contains("Seleccione al menos un contacto", d.Textos)
@@ -125,6 +140,8 @@ Public Class DesempenoTests
         Assert.DoesNotContain("$#", html)
         Assert.Contains("<td>BETO DESEMP</td>", html)
         Assert.Contains(FormatNumber(2400, 2), html)
+        Assert.Contains(FormatNumber(2000, 2) & "</th>", html)
+        Assert.Contains(FormatNumber(-400, 2) & "</th>", html)
         ' Region D3's manager; the branch contact is not of the selection and no seller was picked.
         Assert.Equal({"GERENTE DESEMPENO <gerente.d3@quadenia.example>"}, contactos)
         Dim correo As String = File.ReadAllText(Directory.GetFiles(buzon).Except(antes).Single())

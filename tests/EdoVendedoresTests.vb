@@ -128,6 +128,14 @@ Public Class EdoVendedoresTests
             Assert.Equal(0.3, CDbl(dgv.Rows(7).Cells("% FEB 2025").Value), 4)
             Assert.Equal("ANA EDO", Ctl(Of Label)(frm, "lbl_vendedor3").Text)
             Assert.Empty(d.Textos)
+            ' BETO sold nothing in February: the ratios divide by zero, and the error is shown.
+            Dim beto = Ctl(Of DataGridView)(frm, "dgvvendedores").Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "EV02")
+            Llamar(frm, "dgvvendedores_CellContentDoubleClick", frm, New DataGridViewCellEventArgs(1, beto.Index))
+            Dim fin = Now.AddSeconds(20)
+            Do While d.Textos.Count = 0 AndAlso Now < fin
+                Dialogos.Procesar(100)
+            Loop
+            Assert.Equal({New DivideByZeroException().Message}, d.Textos)
         End Using
     End Sub
 

@@ -218,6 +218,10 @@ Public Class LitrosTests
             grafica.Checked = False
             Ctl(Of CheckBox)(frm, "ChkGrid").Checked = True
             Assert.All(divisiones, Sub(sc) Assert.True(sc.Panel1Collapsed And Not sc.Panel2Collapsed))
+            ' Checking one box while the other is checked leaves only the one just checked.
+            grafica.Checked = True
+            Assert.False(Ctl(Of CheckBox)(frm, "ChkGrid").Checked)
+            Assert.All(divisiones, Sub(sc) Assert.True(sc.Panel2Collapsed And Not sc.Panel1Collapsed))
         End Using
     End Sub
 

@@ -56,7 +56,7 @@ Public Class LogisticaTests
             Assert.Equal(40.0.ToString("N2") & "%", Ctl(Of Label)(frm, "lbl_otif").Text)
             Assert.Equal(ColorTranslator.FromHtml("#680000"), Ctl(Of Label)(frm, "itm_NeSe").ForeColor)
             Assert.Equal(ColorTranslator.FromHtml("#340000"), Ctl(Of Label)(frm, "itm_Otif").ForeColor)
-            ' 5 days over 5 orders; 13 / 5 = 2.6 rounds to 3.
+            ' LOGP5 has no deliveries: 5 days over 4 orders, and 13 / 4 = 3.25 rounds to 3.
             Assert.Equal("1 Días primera visita", Ctl(Of Label)(frm, "lbl_primera").Text)
             Assert.Equal("3 Días entrega completa", Ctl(Of Label)(frm, "lbl_totalidad").Text)
             Assert.Equal("2", Ctl(Of Label)(frm, "lbl_logrados").Text)
@@ -81,20 +81,26 @@ Public Class LogisticaTests
             ' February's orders holding LOGA2: LOGP4 delivered complete and on time, LOGP5 not.
             Assert.Equal("1", Ctl(Of Label)(frm, "lbl_logrados").Text)
             Assert.Equal("1", Ctl(Of Label)(frm, "lbl_Fallidos").Text)
+            ' The day averages are LOGP4's alone: LOGP5 has no delivery days.
+            Assert.Equal("1 Días primera visita", Ctl(Of Label)(frm, "lbl_primera").Text)
+            Assert.Equal("2 Días entrega completa", Ctl(Of Label)(frm, "lbl_totalidad").Text)
             Assert.Equal(1, Ctl(Of Chart)(frm, "chart_DashBorad").Series("NeSe").Points.Count)
         End Using
     End Sub
 
     <Fact>
-    Public Sub Sin_empresa_Buscar_avisa_y_deja_ceros()
+    Public Sub Sin_empresa_Buscar_y_los_detalles_avisan_y_dejan_ceros()
         Using frm = AbrirDashboard(), d As New Dialogos()
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
             ' Mono's bound ListBox goes back to its first item when its selection is cleared, so
             ' the list is left with no company at all.
             Ctl(Of ListBox)(frm, "lb1").DataSource = Nothing
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
-            Assert.Single(d.Textos)
+            Ctl(Of Button)(frm, "ExportarTodos").PerformClick()
+            Ctl(Of Button)(frm, "Button2").PerformClick()
+            Assert.Equal(3, d.Textos.Count)
             Assert.StartsWith("Error: ", d.Textos(0))
+            Assert.Equal({"Selecciona una Empresa.", "Selecciona una Empresa."}, d.Textos.Skip(1))
             Assert.Equal("0%", Ctl(Of Label)(frm, "lbl_NeSe").Text)
             Assert.Equal(Color.LightGray, Ctl(Of Label)(frm, "itm_Otif").ForeColor)
             Assert.Equal(0, Ctl(Of Chart)(frm, "chart_DashBorad").Series("NeSe").Points.Count)

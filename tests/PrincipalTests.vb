@@ -103,6 +103,14 @@ Public Class PrincipalTests
             Assert.False(Control(Of Panel)(mdi, "pnlEEFF").Visible)
             Assert.False(Control(Of Panel)(mdi, "pnlRh").Visible)
             Assert.True(Control(Of Panel)(mdi, "pnlVentas").Visible)
+            ' A group left null in the access table is skipped; the rows after it still count.
+            Control(Of Panel)(mdi, "pnlDashboard").Visible = True
+            Glb_dtAccesos_Perfil = New DataTable
+            Glb_dtAccesos_Perfil.Columns.Add("Grupo")
+            Glb_dtAccesos_Perfil.Rows.Add(DBNull.Value)
+            Glb_dtAccesos_Perfil.Rows.Add("FINANZAS")
+            mdi.CargaMenu()
+            Assert.False(Control(Of Panel)(mdi, "pnlDashboard").Visible)
         End Using
     End Sub
 
@@ -127,7 +135,7 @@ Public Class PrincipalTests
     <Fact>
     Public Sub Estados_Financieros_abren_FrmRptsFinanzas_con_la_direccion_de_su_reporte()
         Dim reportes As New Dictionary(Of String, String) From {
-            {"btnEdoRes_Click", "conta-edoresultadosxsucursal"}, {"btnBalGral_Click", "conta-balancegral"},
+            {"btnEdoRes_Click", "conta-edoresultados"}, {"btnBalGral_Click", "conta-balancegral"},
             {"btnEdoOriyApl_Click", "conta-edooryapl"}, {"btnGastos_Click", "conta-gastos"},
             {"btnAnaliticas_Click", "conta-gastos_analiticas"}, {"btnBalResumido_Click", "conta-balresumido"},
             {"btnFlujoEfectivo_Click", "conta-flujo"}, {"btnEdoResxSuc_Click", "conta-edoresultadosxsucursal"},
