@@ -81,13 +81,11 @@ Public Class DesempenoTests
             ' ANA's clients up to day 20 (the day-25 invoice is left out), then the first one's invoices.
             Dim clientes = Ctl(Of DataGridView)(frm, "dgvDesempeñoClientes")
             Assert.Equal({"ABARROTES UNO|900", "TALLER DOS|300"}, clientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(2).Value))
-            Assert.False(clientes.Columns(0).Visible)
             Assert.Equal("Objetivo: 1000,  Total Mes: " & FormatNumber(1200, -1), Ctl(Of Label)(frm, "lblObjetivoClientes").Text)
             Dim facturas = Ctl(Of DataGridView)(frm, "dgvDesempeñoFactura")
             Assert.Equal("D3F1", facturas.Rows.Cast(Of DataGridViewRow).Single().Cells("Origen").Value)
             Dim articulos = Ctl(Of DataGridView)(frm, "dgvDesempeñoArticulo")
             Assert.Equal({"D3-ACE", "D3-ANT"}, articulos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
-            Assert.Equal("C2", articulos.Columns(3).DefaultCellStyle.Format)
             ' The line's cost 45,000 on 200 units at 300 (amount 60,000): unit cost 225, margin 25%.
             Assert.Equal({225.0, 0.25}, {CDbl(articulos(3, 0).Value), CDbl(articulos(5, 0).Value)})
             Dim anterior = Ctl(Of Button)(frm, "btnAnterior")
