@@ -239,7 +239,7 @@ Public Class frmEdoVendedores
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs)
-        Dim frm As New frmPeriodosResuemn
+        Dim frm As New frmPeriodosResumen
         frm.ShowDialog()
     End Sub
 

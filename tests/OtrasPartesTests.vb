@@ -3,7 +3,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The public parts nothing in the program opens: the vehicle picker (FrmModal_Vehiculo with
-''' ConsultasActivos, data in tests/data/60_activos.sql), frmPeriodosResuemn, the comments template
+''' ConsultasActivos, data in tests/data/60_activos.sql), frmPeriodosResumen, the comments template
 ''' of _ConsultasRpBDP, FrmClaseFillRate's Excel export and Arregladiseeño.
 ''' </summary>
 Public Class OtrasPartesTests
@@ -118,7 +118,7 @@ Public Class OtrasPartesTests
         For dia = 1 To 31
             dias.Rows.Add(CStr(dia), 10.0, If(dia = 22, 5.0, 0.0), "1%")
         Next
-        Using frm As New frmPeriodosResuemn With {.DataGridT = dias}
+        Using frm As New frmPeriodosResumen With {.DataGridT = dias}
             frm.Show()
             Dialogos.Procesar()
             Dim grid = Control(Of DataGridView)(frm, "DGV_periodos")

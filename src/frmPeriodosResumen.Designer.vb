@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class frmPeriodosResuemn
+Partial Class frmPeriodosResumen
     Inherits System.Windows.Forms.Form
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
@@ -48,7 +48,7 @@ Partial Class frmPeriodosResuemn
         Me.DGV_periodos.Size = New System.Drawing.Size(1055, 149)
         Me.DGV_periodos.TabIndex = 2
         '
-        'frmPeriodosResuemn
+        'frmPeriodosResumen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -56,7 +56,7 @@ Partial Class frmPeriodosResuemn
         Me.ClientSize = New System.Drawing.Size(1055, 149)
         Me.Controls.Add(Me.DGV_periodos)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.Name = "frmPeriodosResuemn"
+        Me.Name = "frmPeriodosResumen"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Períodos Días"
         CType(Me.DGV_periodos, System.ComponentModel.ISupportInitialize).EndInit()

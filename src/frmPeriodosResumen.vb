@@ -1,14 +1,14 @@
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 Imports ThoughtWorks.QRCode.Codec.Util
 
-Public Class frmPeriodosResuemn
+Public Class frmPeriodosResumen
     Public DataGridT As DataGridView
 
     ''' <summary>
     ''' DataGridT must be set before the form loads. It needs at least 31 rows, a first column
     ''' headed "Dia" and a last column of percentages ending in "%".
     ''' </summary>
-    Private Sub frmPeriodosResuemn_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPeriodosResumen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim dt As New DataTable()
         Dim dtR As New DataTable()
         Dim dtResumen As New DataTable()
