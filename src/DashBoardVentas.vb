@@ -49,7 +49,7 @@ L0:
     Private Sub InicializarObjetos()
         lblMesActual.Text = NombreDiadeSemana(Now.DayOfWeek) + " " + Now.Day.ToString + " DE " + NombreMes(Now.Month) + " DEL " + Now.Year.ToString
 
-        ' These three designer points are reset, not removed. Dibujar and CreateAnnoation reach
+        ' These three designer points are reset, not removed. Dibujar and CreateAnnotation reach
         ' them by index 0, 1 and 2, so the series must always keep exactly these three points.
         ChartVtasLts.Series(0).Points(0).SetValueXY("Ejercicio Anterior", 0)
         ChartVtasLts.Series(0).Points(1).SetValueXY("Proyección", 0)
@@ -60,7 +60,6 @@ L0:
         ' previous load's data.
         chartTopProducts.Series(0).Points.Clear()
         ChartTopVendedores.Series(0).Points.Clear()
-        ChartLowVendedores.Series(0).Points.Clear()
         ChartLowVendedores.Series(0).Points.Clear()
     End Sub
 
@@ -251,7 +250,7 @@ L0:
         ChartTopVendedores.ChartAreas(0).AxisY.MajorTickMark.Enabled = False
 
         ' Each bar keeps a fixed colour: index 0 is the previous year, 1 the projection, and 2 the
-        ' current sales. The label colours match the callout colours passed to CreateAnnoation
+        ' current sales. The label colours match the callout colours passed to CreateAnnotation
         ' below.
         ChartVtasLts.Series("Series1").Points(0).BackGradientStyle = System.Windows.Forms.DataVisualization.Charting.GradientStyle.None
         ChartVtasLts.Series("Series1").Points(0).BackSecondaryColor = System.Drawing.Color.Bisque
@@ -283,9 +282,9 @@ L0:
         ' the previous ones.
         ChartVtasLts.Annotations.Clear()
         ChartVtasLts.UpdateAnnotations()
-        CreateAnnoation(ChartVtasLts, 0, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAnt"), 2), Drawing.Color.Firebrick)
-        CreateAnnoation(ChartVtasLts, 1, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_ProyectadoAct"), 2), Drawing.Color.LightSeaGreen)
-        CreateAnnoation(ChartVtasLts, 2, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAct"), 2), Drawing.Color.Navy)
+        CreateAnnotation(ChartVtasLts, 0, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAnt"), 2), Drawing.Color.Firebrick)
+        CreateAnnotation(ChartVtasLts, 1, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_ProyectadoAct"), 2), Drawing.Color.LightSeaGreen)
+        CreateAnnotation(ChartVtasLts, 2, FormatNumber(dtInfoVtsLts.Rows(0).Item("Lts_FacturadoAct"), 2), Drawing.Color.Navy)
 
         ChartLowVendedores.Annotations.Clear()
         ChartLowVendedores.UpdateAnnotations()
@@ -299,7 +298,7 @@ L0:
             ChartLowVendedores.ChartAreas(0).AxisX.IsMarginVisible = False
             ChartLowVendedores.ChartAreas(0).AxisY.IsMarginVisible = False
             ChartLowVendedores.Series(0).Points(i).LabelFormat = Formato
-            CreateAnnoation(ChartLowVendedores, i, FormatNumber(row("Litros"), 2), Drawing.Color.Firebrick)
+            CreateAnnotation(ChartLowVendedores, i, FormatNumber(row("Litros"), 2), Drawing.Color.Firebrick)
             i += 1
         Next
 
@@ -325,12 +324,12 @@ L0:
     ''' chart1 is typed Object, so Series(0).Points(i) is resolved only at run time. If point i does
     ''' not exist, the call raises an error, which CargarInfo's handler catches.
     ''' </summary>
-    Private Sub CreateAnnoation(chart1 As Object, i As Integer, sAnotation As String, bcolor As Drawing.Color)
+    Private Sub CreateAnnotation(chart1 As Object, i As Integer, sAnotacion As String, colorTexto As Drawing.Color)
         Dim annotation As New CalloutAnnotation()
-        annotation.Text = sAnotation
+        annotation.Text = sAnotacion
         annotation.BackColor = Drawing.Color.White
         annotation.LineColor = Drawing.Color.Black
-        annotation.ForeColor = bcolor
+        annotation.ForeColor = colorTexto
         ' The offsets place the callout just off its data point rather than on top of it.
         annotation.AnchorOffsetY = 3
         annotation.AnchorOffsetX = 1

@@ -84,13 +84,13 @@ MalEjecutado:
             Next
 
             Dim fila As Int32 = 2
-            For Each columna As DataRow In dt.Rows()
+            For Each renglon As DataRow In dt.Rows()
                 celda = 1
-                For Each renglon As DataColumn In dt.Columns()
+                For Each columna As DataColumn In dt.Columns()
 
                     ' Every value is written through ToString, so DBNull becomes an empty
                     ' cell.
-                    oSheet.Cells(fila, celda).Value = columna(renglon).ToString
+                    oSheet.Cells(fila, celda).Value = renglon(columna).ToString
 
                     celda = celda + 1
                 Next

@@ -51,7 +51,7 @@ Partial Class FrmDashboardGlobal
         Me.lb2 = New System.Windows.Forms.ListBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.DTFin = New System.Windows.Forms.DateTimePicker()
-        Me.DtInicicio = New System.Windows.Forms.DateTimePicker()
+        Me.DtInicio = New System.Windows.Forms.DateTimePicker()
         Me.lblCliente = New System.Windows.Forms.Label()
         Me.txtCiNombre = New System.Windows.Forms.TextBox()
         Me.txtCiiId = New System.Windows.Forms.TextBox()
@@ -77,7 +77,7 @@ Partial Class FrmDashboardGlobal
         Me.itm_NeSe = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.chart_DashBorad = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.chart_DashBoard = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.Panel58 = New System.Windows.Forms.Panel()
         Me.TableLayoutPanel6 = New System.Windows.Forms.TableLayoutPanel()
         Me.pnl_Canales = New System.Windows.Forms.Panel()
@@ -117,7 +117,7 @@ Partial Class FrmDashboardGlobal
         Me.TableLayoutPanel3.SuspendLayout()
         Me.Panel7.SuspendLayout()
         Me.Panel1.SuspendLayout()
-        CType(Me.chart_DashBorad, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chart_DashBoard, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel58.SuspendLayout()
         Me.TableLayoutPanel6.SuspendLayout()
         Me.pnl_Canales.SuspendLayout()
@@ -402,7 +402,7 @@ Partial Class FrmDashboardGlobal
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.DTFin)
-        Me.GroupBox2.Controls.Add(Me.DtInicicio)
+        Me.GroupBox2.Controls.Add(Me.DtInicio)
         Me.GroupBox2.Location = New System.Drawing.Point(573, 13)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(202, 75)
@@ -419,14 +419,14 @@ Partial Class FrmDashboardGlobal
         Me.DTFin.Size = New System.Drawing.Size(189, 24)
         Me.DTFin.TabIndex = 1
         '
-        'DtInicicio
+        'DtInicio
         '
-        Me.DtInicicio.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DtInicicio.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.DtInicicio.Location = New System.Drawing.Point(7, 16)
-        Me.DtInicicio.Name = "DtInicicio"
-        Me.DtInicicio.Size = New System.Drawing.Size(189, 24)
-        Me.DtInicicio.TabIndex = 0
+        Me.DtInicio.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DtInicio.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtInicio.Location = New System.Drawing.Point(7, 16)
+        Me.DtInicio.Name = "DtInicio"
+        Me.DtInicio.Size = New System.Drawing.Size(189, 24)
+        Me.DtInicio.TabIndex = 0
         '
         'lblCliente
         '
@@ -484,7 +484,7 @@ Partial Class FrmDashboardGlobal
         Me.TableLayoutPanel2.ColumnCount = 1
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel2.Controls.Add(Me.TableLayoutPanel1, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.chart_DashBorad, 0, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.chart_DashBoard, 0, 1)
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
@@ -740,7 +740,7 @@ Partial Class FrmDashboardGlobal
         Me.TextBox1.Text = "Nivel de Servicio"
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'chart_DashBorad
+        'chart_DashBoard
         '
         ChartArea1.Area3DStyle.Inclination = 50
         ChartArea1.Area3DStyle.LightStyle = System.Windows.Forms.DataVisualization.Charting.LightStyle.Realistic
@@ -748,15 +748,15 @@ Partial Class FrmDashboardGlobal
         ChartArea1.BorderColor = System.Drawing.Color.Transparent
         ChartArea1.CursorX.SelectionColor = System.Drawing.Color.Gray
         ChartArea1.Name = "ChartArea1"
-        Me.chart_DashBorad.ChartAreas.Add(ChartArea1)
-        Me.chart_DashBorad.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.chart_DashBoard.ChartAreas.Add(ChartArea1)
+        Me.chart_DashBoard.Dock = System.Windows.Forms.DockStyle.Fill
         Legend1.Alignment = System.Drawing.StringAlignment.Center
         Legend1.BorderWidth = 3
         Legend1.Docking = System.Windows.Forms.DataVisualization.Charting.Docking.Bottom
         Legend1.Name = "Legend1"
-        Me.chart_DashBorad.Legends.Add(Legend1)
-        Me.chart_DashBorad.Location = New System.Drawing.Point(6, 159)
-        Me.chart_DashBorad.Name = "chart_DashBorad"
+        Me.chart_DashBoard.Legends.Add(Legend1)
+        Me.chart_DashBoard.Location = New System.Drawing.Point(6, 159)
+        Me.chart_DashBoard.Name = "chart_DashBoard"
         Series1.BorderColor = System.Drawing.Color.Blue
         Series1.BorderWidth = 3
         Series1.ChartArea = "ChartArea1"
@@ -778,12 +778,12 @@ Partial Class FrmDashboardGlobal
         Series3.Color = System.Drawing.Color.Magenta
         Series3.Legend = "Legend1"
         Series3.Name = "OTIF"
-        Me.chart_DashBorad.Series.Add(Series1)
-        Me.chart_DashBorad.Series.Add(Series2)
-        Me.chart_DashBorad.Series.Add(Series3)
-        Me.chart_DashBorad.Size = New System.Drawing.Size(1470, 265)
-        Me.chart_DashBorad.TabIndex = 1
-        Me.chart_DashBorad.Text = "Dashboard"
+        Me.chart_DashBoard.Series.Add(Series1)
+        Me.chart_DashBoard.Series.Add(Series2)
+        Me.chart_DashBoard.Series.Add(Series3)
+        Me.chart_DashBoard.Size = New System.Drawing.Size(1470, 265)
+        Me.chart_DashBoard.TabIndex = 1
+        Me.chart_DashBoard.Text = "Dashboard"
         '
         'Panel58
         '
@@ -1119,7 +1119,7 @@ Partial Class FrmDashboardGlobal
         Me.Panel7.PerformLayout()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
-        CType(Me.chart_DashBorad, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chart_DashBoard, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel58.ResumeLayout(False)
         Me.TableLayoutPanel6.ResumeLayout(False)
         Me.pnl_Canales.ResumeLayout(False)
@@ -1159,7 +1159,7 @@ Partial Class FrmDashboardGlobal
     Friend WithEvents lb2 As ListBox
     Friend WithEvents GroupBox2 As GroupBox
     Friend WithEvents DTFin As DateTimePicker
-    Friend WithEvents DtInicicio As DateTimePicker
+    Friend WithEvents DtInicio As DateTimePicker
     Private WithEvents btnBuscar As Button
     Friend WithEvents pnlPrincipalBack As Panel
     Friend WithEvents Panel51 As Panel
@@ -1183,7 +1183,7 @@ Partial Class FrmDashboardGlobal
     Friend WithEvents itm_NeSe As Label
     Friend WithEvents Panel1 As Panel
     Friend WithEvents TextBox1 As TextBox
-    Friend WithEvents chart_DashBorad As DataVisualization.Charting.Chart
+    Friend WithEvents chart_DashBoard As DataVisualization.Charting.Chart
     Friend WithEvents Panel58 As Panel
     Friend WithEvents TableLayoutPanel6 As TableLayoutPanel
     Friend WithEvents pnl_Canales As Panel

@@ -10,7 +10,7 @@ Public Class FrmDashboardGlobal
         rellenarLstBox()
         ' The search starts on the first day of the current month. The end date keeps the picker's
         ' default.
-        DtInicicio.Value = New DateTime(Date.Now.Year, Date.Now.Month, 1)
+        DtInicio.Value = New DateTime(Date.Now.Year, Date.Now.Month, 1)
     End Sub
     Private Sub rellenarLstBox()
         Conexiones.LlenarEmprsDataList(lb1)
@@ -193,7 +193,7 @@ Public Class FrmDashboardGlobal
 
             Dim parametros As New Dictionary(Of String, Object)
             parametros.Add("nameProcedure", "srv.DashboardPrincipal")
-            parametros.Add("@FechaInicio", DtInicicio.Value)
+            parametros.Add("@FechaInicio", DtInicio.Value)
             ' The end date is sent even for weekly and monthly periods, while the picker is
             ' disabled.
             parametros.Add("@FechaFIn", DTFin.Value)
@@ -309,7 +309,7 @@ Public Class FrmDashboardGlobal
                 itm_NeSe.ForeColor = Color.LightGray
                 itm_FillRate.ForeColor = Color.LightGray
                 itm_Otif.ForeColor = Color.LightGray
-                For Each aux As Series In chart_DashBorad.Series
+                For Each aux As Series In chart_DashBoard.Series
                     aux.Points.Clear()
                 Next
             End If
@@ -327,7 +327,7 @@ Public Class FrmDashboardGlobal
             itm_NeSe.ForeColor = Color.LightGray
             itm_FillRate.ForeColor = Color.LightGray
             itm_Otif.ForeColor = Color.LightGray
-            For Each aux As Series In chart_DashBorad.Series
+            For Each aux As Series In chart_DashBoard.Series
 
                 aux.Points.Clear()
             Next
@@ -369,19 +369,19 @@ Public Class FrmDashboardGlobal
             ' keeps the three lists index-aligned with sortedDates, which the chart loop below
             ' depends on.
             If filteredResults.ContainsKey(yyyyMM) Then
-                Dim dtDia As DataTable = filteredResults(yyyyMM)
+                Dim dtMes As DataTable = filteredResults(yyyyMM)
                 ' Each month bucket holds at least one row, so the per-month divisions cannot
                 ' divide by zero.
-                Dim aComplet_a_Tiempo As Integer = (From row In dtDia Where row.Field(Of Integer)("Completo a Tiempo") = 1).Count()
-                Dim aComplet_unidades As Integer = (From row In dtDia Where row.Field(Of Integer)("Completo en unidades") = 1).Count()
-                Dim aComplet_unidades_tiempo As Integer = (From row In dtDia Where row.Field(Of Integer)("Completo a Tiempo") = 1 AndAlso row.Field(Of Integer)("Completo en unidades") = 1).Count()
+                Dim aComplet_a_Tiempo As Integer = (From row In dtMes Where row.Field(Of Integer)("Completo a Tiempo") = 1).Count()
+                Dim aComplet_unidades As Integer = (From row In dtMes Where row.Field(Of Integer)("Completo en unidades") = 1).Count()
+                Dim aComplet_unidades_tiempo As Integer = (From row In dtMes Where row.Field(Of Integer)("Completo a Tiempo") = 1 AndAlso row.Field(Of Integer)("Completo en unidades") = 1).Count()
 
                 'Nivel de servicio
-                Dim porcentajeNeSe As Double = (aComplet_a_Tiempo / dtDia.Rows.Count) * 100
+                Dim porcentajeNeSe As Double = (aComplet_a_Tiempo / dtMes.Rows.Count) * 100
                 'Fill Rate
-                Dim porcentajeFillRate As Double = (aComplet_unidades / dtDia.Rows.Count) * 100
+                Dim porcentajeFillRate As Double = (aComplet_unidades / dtMes.Rows.Count) * 100
                 'OTIF
-                Dim porcentajeOtif As Double = (aComplet_unidades_tiempo / dtDia.Rows.Count) * 100
+                Dim porcentajeOtif As Double = (aComplet_unidades_tiempo / dtMes.Rows.Count) * 100
                 ' Each Double percentage is converted to Decimal when added.
                 porcentajesNesActual.Add(porcentajeNeSe)
                 porcentajesFillRate.Add(porcentajeFillRate)
@@ -389,9 +389,9 @@ Public Class FrmDashboardGlobal
             End If
         Next
         ' Mostrar los resultados de los cálculos
-        Dim seriesNeSe As Series = chart_DashBorad.Series("NeSe")
-        Dim seriesFillRate As Series = chart_DashBorad.Series("Fill Rate")
-        Dim seriesOTIF As Series = chart_DashBorad.Series("OTIF")
+        Dim seriesNeSe As Series = chart_DashBoard.Series("NeSe")
+        Dim seriesFillRate As Series = chart_DashBoard.Series("Fill Rate")
+        Dim seriesOTIF As Series = chart_DashBoard.Series("OTIF")
         ' Limpiar los datos de la gráfica
         seriesNeSe.Points.Clear()
         seriesFillRate.Points.Clear()
@@ -407,15 +407,15 @@ Public Class FrmDashboardGlobal
             seriesOTIF.Points(i).AxisLabel = sortedDates(i) ' Usamos la fecha de la clave del diccionario como etiqueta en el eje X
         Next
         ' Mostrar todas las etiquetas de fechas
-        chart_DashBorad.ChartAreas(0).AxisX.Interval = 1
+        chart_DashBoard.ChartAreas(0).AxisX.Interval = 1
         ' Nombre del eje X
-        chart_DashBorad.ChartAreas(0).AxisX.Title = "Periodo"
+        chart_DashBoard.ChartAreas(0).AxisX.Title = "Periodo"
         ' Rango del eje Y (porcentajes entre 0 y 100)
-        chart_DashBorad.ChartAreas(0).AxisY.Minimum = 0
-        chart_DashBorad.ChartAreas(0).AxisY.Maximum = 100
-        chart_DashBorad.ChartAreas(0).AxisY.Interval = 10
+        chart_DashBoard.ChartAreas(0).AxisY.Minimum = 0
+        chart_DashBoard.ChartAreas(0).AxisY.Maximum = 100
+        chart_DashBoard.ChartAreas(0).AxisY.Interval = 10
         ' Agregar etiqueta al eje Y (porcentaje)
-        chart_DashBorad.ChartAreas(0).AxisY.Title = "Porcentaje"
+        chart_DashBoard.ChartAreas(0).AxisY.Title = "Porcentaje"
     End Sub
 
     ''' <summary>
@@ -445,7 +445,7 @@ Public Class FrmDashboardGlobal
         End If
         Dim parametros As New Dictionary(Of String, Object)
         parametros.Add("nameProcedure", "srv.DashboardxSucursal")
-        parametros.Add("@FechaInicio", DtInicicio.Value)
+        parametros.Add("@FechaInicio", DtInicio.Value)
         parametros.Add("@FechaFIn", DTFin.Value)
         parametros.Add("@Periodo", iPeriodo)
         parametros.Add("@Sucursales", SucursalesSelec)
@@ -455,9 +455,9 @@ Public Class FrmDashboardGlobal
         parametros.Add("@idEmpresa", lb1.SelectedValue.ToString())
         parametros.Add("@iError", 0)
         parametros.Add("@msg", "")
-        Dim _dt As New FrmServiceModalDetalle
-        _dt.parametros = parametros
-        _dt.ShowDialog()
+        Dim frmDetalle As New FrmServiceModalDetalle
+        frmDetalle.parametros = parametros
+        frmDetalle.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -486,7 +486,7 @@ Public Class FrmDashboardGlobal
         End If
         Dim parametros As New Dictionary(Of String, Object)
         parametros.Add("nameProcedure", "srv.DashboardPrincipal")
-        parametros.Add("@FechaInicio", DtInicicio.Value)
+        parametros.Add("@FechaInicio", DtInicio.Value)
         parametros.Add("@FechaFIn", DTFin.Value)
         parametros.Add("@Periodo", iPeriodo)
         parametros.Add("@Sucursales", SucursalesSelec)
@@ -496,9 +496,9 @@ Public Class FrmDashboardGlobal
         parametros.Add("@idEmpresa", lb1.SelectedValue.ToString())
         parametros.Add("@iError", 0)
         parametros.Add("@msg", "")
-        Dim _dt As New FrmServiceModalDetalle
-        _dt.parametros = parametros
-        _dt.ShowDialog()
+        Dim frmDetalle As New FrmServiceModalDetalle
+        frmDetalle.parametros = parametros
+        frmDetalle.ShowDialog()
     End Sub
 
 

@@ -25,8 +25,7 @@ Public Class FrmModal_Vehiculo
     End Sub
 
     Private Sub Consulta()
-        Dim dta As New DataTable
-        dta = _consActivos.ConsultavehiculosModal(txt_T1_nombre.Text, cmb_T1_Tipo.Text, TextBox1.Text, oop)
+        Dim dta As DataTable = _consActivos.ConsultavehiculosModal(txt_T1_nombre.Text, cmb_T1_Tipo.Text, TextBox1.Text, oop)
         ' Unbinding first is required, because Rows.Clear throws while the grid is data-bound.
         dgv_terrenos.DataSource = Nothing
         dgv_terrenos.Rows.Clear()

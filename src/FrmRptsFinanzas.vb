@@ -19,14 +19,14 @@ Public Class FrmRptsFinanzas
         End Try
     End Sub
 
-    Private Sub FrmRptsWeb_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmRptsFinanzas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             InitializeWebBrowser()
         Catch ex As Exception
             MessageBox.Show("Error en FrmRptsWeb_Load: " & ex.Message & Environment.NewLine & ex.StackTrace)
         End Try
     End Sub
-    Private Sub FrmRptsWeb_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub FrmRptsFinanzas_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             If webBrowser IsNot Nothing Then
                 webBrowser.Dispose()

@@ -28,7 +28,7 @@ Partial Class MdiPrincipal
         Me.btnCambiarPass = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblTituloAplicacion = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.lblCopyrigth = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lblCopyright = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblVersionApp = New System.Windows.Forms.ToolStripStatusLabel()
         Me.TabContainerPrincipal = New MdiTabControl.TabControl()
         Me.pnlHeader = New System.Windows.Forms.Panel()
@@ -54,7 +54,7 @@ Partial Class MdiPrincipal
         Me.TabChevron = New System.Windows.Forms.TabPage()
         Me.btnRebates = New System.Windows.Forms.Button()
         Me.TabEEFF = New System.Windows.Forms.TabPage()
-        Me.flpEEFFF = New System.Windows.Forms.FlowLayoutPanel()
+        Me.flpEEFF = New System.Windows.Forms.FlowLayoutPanel()
         Me.btnEdoRes = New System.Windows.Forms.Button()
         Me.btnBalGral = New System.Windows.Forms.Button()
         Me.btnEdoOriyApl = New System.Windows.Forms.Button()
@@ -117,7 +117,7 @@ Partial Class MdiPrincipal
         Me.flpVentas.SuspendLayout
         Me.TabChevron.SuspendLayout
         Me.TabEEFF.SuspendLayout
-        Me.flpEEFFF.SuspendLayout
+        Me.flpEEFF.SuspendLayout
         Me.TabLogistica.SuspendLayout
         Me.TabActFijos.SuspendLayout
         Me.TabDashBoard.SuspendLayout
@@ -136,7 +136,7 @@ Partial Class MdiPrincipal
         'StatusStrip
         '
         Me.StatusStrip.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnIncidencia, Me.btnCambiarPass, Me.lblUsuario, Me.lblTituloAplicacion, Me.lblCopyrigth, Me.lblVersionApp})
+        Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnIncidencia, Me.btnCambiarPass, Me.lblUsuario, Me.lblTituloAplicacion, Me.lblCopyright, Me.lblVersionApp})
         Me.StatusStrip.Location = New System.Drawing.Point(0, 718)
         Me.StatusStrip.Name = "StatusStrip"
         Me.StatusStrip.Padding = New System.Windows.Forms.Padding(1, 0, 19, 0)
@@ -175,11 +175,11 @@ Partial Class MdiPrincipal
         Me.lblTituloAplicacion.Size = New System.Drawing.Size(117, 21)
         Me.lblTituloAplicacion.Text = "TituloAplicacion"
         '
-        'lblCopyrigth
+        'lblCopyright
         '
-        Me.lblCopyrigth.Name = "lblCopyrigth"
-        Me.lblCopyrigth.Size = New System.Drawing.Size(78, 21)
-        Me.lblCopyrigth.Text = "CopyRigth"
+        Me.lblCopyright.Name = "lblCopyright"
+        Me.lblCopyright.Size = New System.Drawing.Size(78, 21)
+        Me.lblCopyright.Text = "CopyRigth"
         '
         'lblVersionApp
         '
@@ -558,31 +558,31 @@ Partial Class MdiPrincipal
         '
         'TabEEFF
         '
-        Me.TabEEFF.Controls.Add(Me.flpEEFFF)
+        Me.TabEEFF.Controls.Add(Me.flpEEFF)
         Me.TabEEFF.Location = New System.Drawing.Point(4, 26)
         Me.TabEEFF.Name = "TabEEFF"
         Me.TabEEFF.Size = New System.Drawing.Size(1916, 68)
         Me.TabEEFF.TabIndex = 4
         Me.TabEEFF.UseVisualStyleBackColor = true
         '
-        'flpEEFFF
+        'flpEEFF
         '
-        Me.flpEEFFF.AutoScroll = true
-        Me.flpEEFFF.Controls.Add(Me.btnEdoRes)
-        Me.flpEEFFF.Controls.Add(Me.btnBalGral)
-        Me.flpEEFFF.Controls.Add(Me.btnEdoOriyApl)
-        Me.flpEEFFF.Controls.Add(Me.btnGastos)
-        Me.flpEEFFF.Controls.Add(Me.btnAnaliticas)
-        Me.flpEEFFF.Controls.Add(Me.btnBalResumido)
-        Me.flpEEFFF.Controls.Add(Me.btnEdoResVendedores)
-        Me.flpEEFFF.Controls.Add(Me.btnFlujoEfectivo)
-        Me.flpEEFFF.Controls.Add(Me.btnEdoResxSuc)
-        Me.flpEEFFF.Controls.Add(Me.btnEdoResuConsolidado)
-        Me.flpEEFFF.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.flpEEFFF.Location = New System.Drawing.Point(0, 0)
-        Me.flpEEFFF.Name = "flpEEFFF"
-        Me.flpEEFFF.Size = New System.Drawing.Size(1916, 68)
-        Me.flpEEFFF.TabIndex = 0
+        Me.flpEEFF.AutoScroll = true
+        Me.flpEEFF.Controls.Add(Me.btnEdoRes)
+        Me.flpEEFF.Controls.Add(Me.btnBalGral)
+        Me.flpEEFF.Controls.Add(Me.btnEdoOriyApl)
+        Me.flpEEFF.Controls.Add(Me.btnGastos)
+        Me.flpEEFF.Controls.Add(Me.btnAnaliticas)
+        Me.flpEEFF.Controls.Add(Me.btnBalResumido)
+        Me.flpEEFF.Controls.Add(Me.btnEdoResVendedores)
+        Me.flpEEFF.Controls.Add(Me.btnFlujoEfectivo)
+        Me.flpEEFF.Controls.Add(Me.btnEdoResxSuc)
+        Me.flpEEFF.Controls.Add(Me.btnEdoResuConsolidado)
+        Me.flpEEFF.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.flpEEFF.Location = New System.Drawing.Point(0, 0)
+        Me.flpEEFF.Name = "flpEEFF"
+        Me.flpEEFF.Size = New System.Drawing.Size(1916, 68)
+        Me.flpEEFF.TabIndex = 0
         '
         'btnEdoRes
         '
@@ -1409,8 +1409,8 @@ Partial Class MdiPrincipal
         Me.TabChevron.ResumeLayout(false)
         Me.TabChevron.PerformLayout
         Me.TabEEFF.ResumeLayout(false)
-        Me.flpEEFFF.ResumeLayout(false)
-        Me.flpEEFFF.PerformLayout
+        Me.flpEEFF.ResumeLayout(false)
+        Me.flpEEFF.PerformLayout
         Me.TabLogistica.ResumeLayout(false)
         Me.TabActFijos.ResumeLayout(false)
         Me.TabDashBoard.ResumeLayout(false)
@@ -1442,7 +1442,7 @@ End Sub
     Friend WithEvents btnCambiarPass As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblTituloAplicacion As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblCopyrigth As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCopyright As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblVersionApp As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents TabContainerPrincipal As MdiTabControl.TabControl
     Friend WithEvents pnlHeader As System.Windows.Forms.Panel
@@ -1506,7 +1506,7 @@ End Sub
     Friend WithEvents btnPlanVtaxMes As System.Windows.Forms.Button
     Friend WithEvents btnCliSinAsignar As System.Windows.Forms.Button
     Friend WithEvents btnClientesMov As System.Windows.Forms.Button
-    Friend WithEvents flpEEFFF As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents flpEEFF As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents btnEdoRes As System.Windows.Forms.Button
     Friend WithEvents btnBalGral As System.Windows.Forms.Button
     Friend WithEvents btnEdoOriyApl As System.Windows.Forms.Button

@@ -54,13 +54,11 @@ Public Class MdiPrincipal
     ''' </summary>
     Private Sub CambiarTab(vsNombre As String)
         Dim myAssembly As [Assembly] = [Assembly].GetExecutingAssembly()
-        Dim sNombreForma As String
         For Each controlType As Type In myAssembly.GetTypes()
             If controlType.Name.ToUpperInvariant() = vsNombre.ToUpperInvariant() Then
                 ' CreateInstance needs the namespace-qualified name, so the short name is replaced
                 ' only when a match is found.
                 vsNombre = controlType.Namespace & "." & controlType.Name
-                sNombreForma = controlType.Name
 
                 Exit For
             End If
@@ -93,14 +91,14 @@ Public Class MdiPrincipal
     ''' not matter, and a null group matches none. This only hides panels, never shows them.
     ''' </summary>
     Public Sub CargaMenu()
-        Dim ibuscaFinanfa As Boolean = False
+        Dim ibuscaFinanzas As Boolean = False
         Dim ibuscaDashBoards As Boolean = False
         Dim ibuscaRh As Boolean = False
 
         For Each row As DataRow In Glb_dtAccesos_Perfil.Rows
             Select Case UCase(Trim(row("Grupo").ToString))
                 Case "FINANZAS"
-                    ibuscaFinanfa = True
+                    ibuscaFinanzas = True
                 Case "DASHBOARDS"
                     ibuscaDashBoards = True
                 Case "RECURSOS HUMANOS"
@@ -110,7 +108,7 @@ Public Class MdiPrincipal
 
         ' An empty access table hides all three panels. Cartera, Ventas, Chevron, Logistica and
         ' Act. Fijos are not governed here.
-        If ibuscaFinanfa = False Then
+        If ibuscaFinanzas = False Then
             pnlEEFF.Visible = False
         End If
 

@@ -59,7 +59,7 @@ ErrUsoStored:
     ''' <summary>
     ''' Returns an empty table with only the column layout; callers add the rows.
     ''' </summary>
-    Public Function DatatTableComentarios() As DataTable
+    Public Function DataTableComentarios() As DataTable
         Dim dt As New DataTable("ComentariosVentas_Proyeccion")
 
         ' Definir las columnas con tipos

@@ -24,7 +24,7 @@ Public Class LogisticaTests
         Ctl(Of CheckBox)(frm, "CheckBox1").Checked = True
         Ctl(Of CheckBox)(frm, "ChkSucursales").Checked = True
         Ctl(Of RadioButton)(frm, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(frm, "DtInicicio").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(frm, "DtInicio").Value = New Date(2024, 1, 1)
         Ctl(Of DateTimePicker)(frm, "DTFin").Value = New Date(2024, 2, 29)
         Return frm
     End Function
@@ -61,7 +61,7 @@ Public Class LogisticaTests
             Assert.Equal("3 Días entrega completa", Ctl(Of Label)(frm, "lbl_totalidad").Text)
             Assert.Equal("2", Ctl(Of Label)(frm, "lbl_logrados").Text)
             Assert.Equal("3", Ctl(Of Label)(frm, "lbl_Fallidos").Text)
-            Dim otif As Series = Ctl(Of Chart)(frm, "chart_DashBorad").Series("OTIF")
+            Dim otif As Series = Ctl(Of Chart)(frm, "chart_DashBoard").Series("OTIF")
             Assert.Equal({"2024-01", "2024-02"}, otif.Points.Select(Function(p) p.AxisLabel))
             Assert.Equal(50.0, otif.Points(1).YValues(0))
         Finally
@@ -75,7 +75,7 @@ Public Class LogisticaTests
     Public Sub Periodo_mensual_y_articulo_filtran_los_pedidos()
         Using frm = AbrirDashboard()
             Ctl(Of RadioButton)(frm, "rbMensual").Checked = True
-            Ctl(Of DateTimePicker)(frm, "DtInicicio").Value = New Date(2024, 2, 15)
+            Ctl(Of DateTimePicker)(frm, "DtInicio").Value = New Date(2024, 2, 15)
             Ctl(Of TextBox)(frm, "TxtCodigoArticulo").Text = "LOGA2"
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
             ' February's orders holding LOGA2: LOGP4 delivered complete and on time, LOGP5 not.
@@ -84,7 +84,7 @@ Public Class LogisticaTests
             ' The day averages are LOGP4's alone: LOGP5 has no delivery days.
             Assert.Equal("1 Días primera visita", Ctl(Of Label)(frm, "lbl_primera").Text)
             Assert.Equal("2 Días entrega completa", Ctl(Of Label)(frm, "lbl_totalidad").Text)
-            Assert.Equal(1, Ctl(Of Chart)(frm, "chart_DashBorad").Series("NeSe").Points.Count)
+            Assert.Equal(1, Ctl(Of Chart)(frm, "chart_DashBoard").Series("NeSe").Points.Count)
         End Using
     End Sub
 
@@ -103,7 +103,7 @@ Public Class LogisticaTests
             Assert.Equal({"Selecciona una Empresa.", "Selecciona una Empresa."}, d.Textos.Skip(1))
             Assert.Equal("0%", Ctl(Of Label)(frm, "lbl_NeSe").Text)
             Assert.Equal(Color.LightGray, Ctl(Of Label)(frm, "itm_Otif").ForeColor)
-            Assert.Equal(0, Ctl(Of Chart)(frm, "chart_DashBorad").Series("NeSe").Points.Count)
+            Assert.Equal(0, Ctl(Of Chart)(frm, "chart_DashBoard").Series("NeSe").Points.Count)
         End Using
     End Sub
 

@@ -130,7 +130,7 @@ Public Class OtrasPartesTests
 
     <Fact>
     Public Sub DatatTableComentarios_toma_un_renglon_de_su_formato()
-        Dim dt As DataTable = New _ConsultasRpBDP().DatatTableComentarios()
+        Dim dt As DataTable = New _ConsultasRpBDP().DataTableComentarios()
         dt.Rows.Add(1, "V01", "Cliente cerro", 2025, 3, "F-100", 2, "MOV-100", "C01", "ART1", "VENTA")
         Assert.Equal("ComentariosVentas_Proyeccion", dt.TableName)
         Assert.Equal(2025, dt.Rows(0)("Anio"))
