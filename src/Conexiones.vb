@@ -68,7 +68,7 @@ Public Module Conexiones
     ''' <summary>
     ''' The clients' segments (sTipo "SEGMENTO") or channels ("CANAL").
     ''' </summary>
-    Public Sub pubRellenarSegmentosCanalaes(ByVal Lista As ListBox, sTipo As String, bLimpiar As Boolean)
+    Public Sub pubRellenarSegmentosCanales(ByVal Lista As ListBox, sTipo As String, bLimpiar As Boolean)
         If bLimpiar Then Lista.Items.Clear()
         Using dr As SqlDataReader = EjecutarSP("SP_SegmentosCanales", New SqlParameter("@Tipo", sTipo))
             Do While dr.Read

@@ -72,11 +72,11 @@ Partial Class frmEdoVendedores
         Me.labelRegion = New System.Windows.Forms.Label()
         Me.lbRegion = New System.Windows.Forms.ListBox()
         Me.ChkSucursales = New System.Windows.Forms.CheckBox()
-        Me._sucursalLabel = New System.Windows.Forms.Label()
-        Me._sucursalListBox = New System.Windows.Forms.ListBox()
+        Me.labelSucursal = New System.Windows.Forms.Label()
+        Me.lbSucursal = New System.Windows.Forms.ListBox()
         Me.ChkZonas = New System.Windows.Forms.CheckBox()
-        Me._zonaLabel = New System.Windows.Forms.Label()
-        Me._zonaListBox = New System.Windows.Forms.ListBox()
+        Me.labelZona = New System.Windows.Forms.Label()
+        Me.lbZona = New System.Windows.Forms.ListBox()
         Me.gbFechas = New System.Windows.Forms.GroupBox()
         Me.dtFechaFin = New System.Windows.Forms.DateTimePicker()
         Me.dtFechaInicio = New System.Windows.Forms.DateTimePicker()
@@ -566,11 +566,11 @@ Partial Class frmEdoVendedores
         Me.FrameAcciones.Controls.Add(Me.labelRegion)
         Me.FrameAcciones.Controls.Add(Me.lbRegion)
         Me.FrameAcciones.Controls.Add(Me.ChkSucursales)
-        Me.FrameAcciones.Controls.Add(Me._sucursalLabel)
-        Me.FrameAcciones.Controls.Add(Me._sucursalListBox)
+        Me.FrameAcciones.Controls.Add(Me.labelSucursal)
+        Me.FrameAcciones.Controls.Add(Me.lbSucursal)
         Me.FrameAcciones.Controls.Add(Me.ChkZonas)
-        Me.FrameAcciones.Controls.Add(Me._zonaLabel)
-        Me.FrameAcciones.Controls.Add(Me._zonaListBox)
+        Me.FrameAcciones.Controls.Add(Me.labelZona)
+        Me.FrameAcciones.Controls.Add(Me.lbZona)
         Me.FrameAcciones.Controls.Add(Me.gbFechas)
         Me.FrameAcciones.Controls.Add(Me.ChkSegmentos)
         Me.FrameAcciones.Controls.Add(Me.ChkCanales)
@@ -697,27 +697,27 @@ Partial Class frmEdoVendedores
         Me.ChkSucursales.TabIndex = 638
         Me.ChkSucursales.UseVisualStyleBackColor = True
         '
-        '_sucursalLabel
+        'labelSucursal
         '
-        Me._sucursalLabel.AutoSize = True
-        Me._sucursalLabel.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._sucursalLabel.Location = New System.Drawing.Point(418, 11)
-        Me._sucursalLabel.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
-        Me._sucursalLabel.Name = "_sucursalLabel"
-        Me._sucursalLabel.Size = New System.Drawing.Size(66, 17)
-        Me._sucursalLabel.TabIndex = 637
-        Me._sucursalLabel.Text = "Sucursal"
+        Me.labelSucursal.AutoSize = True
+        Me.labelSucursal.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labelSucursal.Location = New System.Drawing.Point(418, 11)
+        Me.labelSucursal.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.labelSucursal.Name = "labelSucursal"
+        Me.labelSucursal.Size = New System.Drawing.Size(66, 17)
+        Me.labelSucursal.TabIndex = 637
+        Me.labelSucursal.Text = "Sucursal"
         '
-        '_sucursalListBox
+        'lbSucursal
         '
-        Me._sucursalListBox.FormattingEnabled = True
-        Me._sucursalListBox.Location = New System.Drawing.Point(402, 28)
-        Me._sucursalListBox.Margin = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        Me._sucursalListBox.Name = "_sucursalListBox"
-        Me._sucursalListBox.ScrollAlwaysVisible = True
-        Me._sucursalListBox.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
-        Me._sucursalListBox.Size = New System.Drawing.Size(95, 95)
-        Me._sucursalListBox.TabIndex = 636
+        Me.lbSucursal.FormattingEnabled = True
+        Me.lbSucursal.Location = New System.Drawing.Point(402, 28)
+        Me.lbSucursal.Margin = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        Me.lbSucursal.Name = "lbSucursal"
+        Me.lbSucursal.ScrollAlwaysVisible = True
+        Me.lbSucursal.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
+        Me.lbSucursal.Size = New System.Drawing.Size(95, 95)
+        Me.lbSucursal.TabIndex = 636
         '
         'ChkZonas
         '
@@ -730,27 +730,27 @@ Partial Class frmEdoVendedores
         Me.ChkZonas.TabIndex = 632
         Me.ChkZonas.UseVisualStyleBackColor = True
         '
-        '_zonaLabel
+        'labelZona
         '
-        Me._zonaLabel.AutoSize = True
-        Me._zonaLabel.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._zonaLabel.Location = New System.Drawing.Point(319, 11)
-        Me._zonaLabel.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
-        Me._zonaLabel.Name = "_zonaLabel"
-        Me._zonaLabel.Size = New System.Drawing.Size(43, 17)
-        Me._zonaLabel.TabIndex = 631
-        Me._zonaLabel.Text = "Zona"
+        Me.labelZona.AutoSize = True
+        Me.labelZona.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.labelZona.Location = New System.Drawing.Point(319, 11)
+        Me.labelZona.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.labelZona.Name = "labelZona"
+        Me.labelZona.Size = New System.Drawing.Size(43, 17)
+        Me.labelZona.TabIndex = 631
+        Me.labelZona.Text = "Zona"
         '
-        '_zonaListBox
+        'lbZona
         '
-        Me._zonaListBox.FormattingEnabled = True
-        Me._zonaListBox.Location = New System.Drawing.Point(303, 28)
-        Me._zonaListBox.Margin = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        Me._zonaListBox.Name = "_zonaListBox"
-        Me._zonaListBox.ScrollAlwaysVisible = True
-        Me._zonaListBox.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
-        Me._zonaListBox.Size = New System.Drawing.Size(95, 95)
-        Me._zonaListBox.TabIndex = 630
+        Me.lbZona.FormattingEnabled = True
+        Me.lbZona.Location = New System.Drawing.Point(303, 28)
+        Me.lbZona.Margin = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        Me.lbZona.Name = "lbZona"
+        Me.lbZona.ScrollAlwaysVisible = True
+        Me.lbZona.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
+        Me.lbZona.Size = New System.Drawing.Size(95, 95)
+        Me.lbZona.TabIndex = 630
         '
         'gbFechas
         '
@@ -979,11 +979,11 @@ Partial Class frmEdoVendedores
     Friend WithEvents labelRegion As Label
     Friend WithEvents lbRegion As ListBox
     Friend WithEvents ChkSucursales As CheckBox
-    Friend WithEvents _sucursalLabel As Label
-    Friend WithEvents _sucursalListBox As ListBox
+    Friend WithEvents labelSucursal As Label
+    Friend WithEvents lbSucursal As ListBox
     Friend WithEvents ChkZonas As CheckBox
-    Friend WithEvents _zonaLabel As Label
-    Friend WithEvents _zonaListBox As ListBox
+    Friend WithEvents labelZona As Label
+    Friend WithEvents lbZona As ListBox
     Friend WithEvents gbFechas As GroupBox
     Friend WithEvents dtFechaFin As DateTimePicker
     Friend WithEvents dtFechaInicio As DateTimePicker

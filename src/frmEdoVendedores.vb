@@ -18,7 +18,7 @@ Public Class frmEdoVendedores
 
     Dim primeraCarga As Boolean = True
 
-    Private Sub frmVolumenxDiaM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmEdoVendedores_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dtVtsRegiones = New DataTable("dtVtsRegiones")
         CrearDtTempString(dtVtsRegiones)
         dtVtsZonas = New DataTable("dtVtsZonas")
@@ -32,8 +32,8 @@ Public Class frmEdoVendedores
         Adaptar()
         Me.Cursor = Cursors.WaitCursor
         Glb_Id_Empresa = "EAGLE"
-        pubRellenarSegmentosCanalaes(lbSegmentos, "SEGMENTO", True)
-        pubRellenarSegmentosCanalaes(lbCanales, "CANAL", True)
+        pubRellenarSegmentosCanales(lbSegmentos, "SEGMENTO", True)
+        pubRellenarSegmentosCanales(lbCanales, "CANAL", True)
         ChkSegmentos.Checked = True
         ChkCanales.Checked = True
         ' Columns after the name hold amounts and are right-aligned.
@@ -48,15 +48,15 @@ Public Class frmEdoVendedores
         lbRegion.Items.Clear()
         Conexiones.RellenarListaRegiones(lbRegion)
         dtVtsRegiones.Rows.Clear()
-        _zonaListBox.Items.Clear()
+        lbZona.Items.Clear()
         dtVtsZonas.Rows.Clear()
         dtVtsSucursales.Rows.Clear()
         seleccionarTodo(lbRegion)
-        seleccionarTodo(_zonaListBox)
-        seleccionarTodo(_sucursalListBox)
+        seleccionarTodo(lbZona)
+        seleccionarTodo(lbSucursal)
         ValoresSelecciones(dtVtsRegiones, lbRegion, 0)
-        ValoresSelecciones(dtVtsZonas, _zonaListBox, 0, 2)
-        ValoresSelecciones(dtVtsSucursales, _sucursalListBox, 0)
+        ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+        ValoresSelecciones(dtVtsSucursales, lbSucursal, 0)
         Me.Cursor = Cursors.WaitCursor
         Me.Cursor = Cursors.Default
     End Sub
@@ -74,12 +74,12 @@ Public Class frmEdoVendedores
             lbRegion.Visible = True
             labelRegion.Visible = True
             ChkRegiones.Visible = True
-            _sucursalLabel.Visible = True
+            labelSucursal.Visible = True
             ChkSucursales.Visible = True
-            _sucursalListBox.Visible = True
-            _zonaLabel.Visible = True
+            lbSucursal.Visible = True
+            labelZona.Visible = True
             ChkZonas.Visible = True
-            _zonaListBox.Visible = True
+            lbZona.Visible = True
             btnBuscar.Visible = True
             gbFechas.Visible = True
             lbSegmentos.Visible = True
@@ -89,15 +89,15 @@ Public Class frmEdoVendedores
             lbRegion.Items.Clear()
             Conexiones.RellenarListaRegiones(lbRegion)
             dtVtsRegiones.Rows.Clear()
-            _zonaListBox.Items.Clear()
+            lbZona.Items.Clear()
             dtVtsZonas.Rows.Clear()
             dtVtsSucursales.Rows.Clear()
             seleccionarTodo(lbRegion)
-            seleccionarTodo(_zonaListBox)
-            seleccionarTodo(_sucursalListBox)
+            seleccionarTodo(lbZona)
+            seleccionarTodo(lbSucursal)
             ValoresSelecciones(dtVtsRegiones, lbRegion, 0)
-            ValoresSelecciones(dtVtsZonas, _zonaListBox, 0, 2)
-            ValoresSelecciones(dtVtsSucursales, _sucursalListBox, 0)
+            ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+            ValoresSelecciones(dtVtsSucursales, lbSucursal, 0)
             btnBuscar.Enabled = True
             btnBuscar.Enabled = True
             gbFechas.Enabled = True
@@ -106,8 +106,8 @@ Public Class frmEdoVendedores
             ChkZonas.Enabled = True
             ChkSucursales.Enabled = True
             lbRegion.Enabled = True
-            _zonaListBox.Enabled = True
-            _sucursalListBox.Enabled = True
+            lbZona.Enabled = True
+            lbSucursal.Enabled = True
             lbSegmentos.Enabled = True
             ChkSegmentos.Enabled = True
             lbCanales.Enabled = True
@@ -300,9 +300,9 @@ Public Class frmEdoVendedores
         ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 2)
         ' The order matters. Regions are captured first, then zones are reloaded from them, then
         ' the zone selection is captured, then branches are reloaded from both tables.
-        Conexiones.SPRellenarListaZonasXRegion(_zonaListBox, dtVtsRegiones)
-        ValoresSelecciones(dtVtsZonas, _zonaListBox, 0, 2)
-        Conexiones.SPRellenarListaSucursalesXZonas(_sucursalListBox, dtVtsRegiones, dtVtsZonas)
+        Conexiones.SPRellenarListaZonasXRegion(lbZona, dtVtsRegiones)
+        ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+        Conexiones.SPRellenarListaSucursalesXZonas(lbSucursal, dtVtsRegiones, dtVtsZonas)
         aminlb = False
         ' These are reset after aminlb is cleared. If a box was checked, its handler runs and
         ' clears that list's selection.
@@ -320,46 +320,46 @@ Public Class frmEdoVendedores
         End If
     End Sub
 
-    Private Sub lbZona_SelectedIndexChanged(sender As Object, e As EventArgs) Handles _zonaListBox.SelectedIndexChanged
+    Private Sub lbZona_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbZona.SelectedIndexChanged
         aminlb = True
         ChkZonas.Checked = False
-        If _zonaListBox.SelectedItems.Count = 0 Then ChkZonas.Checked = False
-        If _zonaListBox.Items.Count = _zonaListBox.SelectedItems.Count Then ChkZonas.Checked = True
+        If lbZona.SelectedItems.Count = 0 Then ChkZonas.Checked = False
+        If lbZona.Items.Count = lbZona.SelectedItems.Count Then ChkZonas.Checked = True
         dtVtsZonas.Rows.Clear()
         dtVtsSucursales.Rows.Clear()
-        ValoresSelecciones(dtVtsZonas, _zonaListBox, 0, 2)
-        Conexiones.SPRellenarListaSucursalesXZonas(_sucursalListBox, dtVtsRegiones, dtVtsZonas)
+        ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+        Conexiones.SPRellenarListaSucursalesXZonas(lbSucursal, dtVtsRegiones, dtVtsZonas)
         aminlb = False
         ChkSucursales.Checked = False
     End Sub
 
-    Private Sub lb1_MouseDown(sender As Object, e As MouseEventArgs) Handles _zonaListBox.MouseDown
+    Private Sub lbZona_MouseDown(sender As Object, e As MouseEventArgs) Handles lbZona.MouseDown
         If (Control.ModifierKeys = Keys.Control _
             Or (Control.ModifierKeys = Keys.Control _
             Or e.Button = MouseButtons.Left)) Then
-            _zonaListBox.SelectionMode = SelectionMode.MultiExtended
+            lbZona.SelectionMode = SelectionMode.MultiExtended
         ElseIf e.Button = MouseButtons.Left Then
-            _zonaListBox.SelectionMode = SelectionMode.MultiSimple
+            lbZona.SelectionMode = SelectionMode.MultiSimple
         End If
     End Sub
 
-    Private Sub lbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles _sucursalListBox.SelectedIndexChanged
+    Private Sub lbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbSucursal.SelectedIndexChanged
         aminlb = True
         ChkSucursales.Checked = False
-        If _sucursalListBox.SelectedItems.Count = 0 Then ChkSucursales.Checked = False
-        If _sucursalListBox.Items.Count = _sucursalListBox.SelectedItems.Count Then ChkSucursales.Checked = True
+        If lbSucursal.SelectedItems.Count = 0 Then ChkSucursales.Checked = False
+        If lbSucursal.Items.Count = lbSucursal.SelectedItems.Count Then ChkSucursales.Checked = True
         dtVtsSucursales.Rows.Clear()
-        ValoresSelecciones(dtVtsSucursales, _sucursalListBox, 0)
+        ValoresSelecciones(dtVtsSucursales, lbSucursal, 0)
         aminlb = False
     End Sub
 
-    Private Sub lb2_MouseDown(sender As Object, e As MouseEventArgs) Handles _sucursalListBox.MouseDown
+    Private Sub lbSucursal_MouseDown(sender As Object, e As MouseEventArgs) Handles lbSucursal.MouseDown
         If (Control.ModifierKeys = Keys.Control _
             Or (Control.ModifierKeys = Keys.Control _
             Or e.Button = MouseButtons.Left)) Then
-            _sucursalListBox.SelectionMode = SelectionMode.MultiExtended
+            lbSucursal.SelectionMode = SelectionMode.MultiExtended
         ElseIf e.Button = MouseButtons.Left Then
-            _sucursalListBox.SelectionMode = SelectionMode.MultiSimple
+            lbSucursal.SelectionMode = SelectionMode.MultiSimple
         End If
     End Sub
     ''' <summary>
@@ -540,9 +540,9 @@ Public Class frmEdoVendedores
         If aminlb Then Exit Sub
         If varchk = True Then
             If ChkZonas.Checked = True Then
-                seleccionarTodo(_zonaListBox)
+                seleccionarTodo(lbZona)
             Else
-                _zonaListBox.ClearSelected()
+                lbZona.ClearSelected()
             End If
         End If
         ChkSucursales.Checked = False
@@ -552,9 +552,9 @@ Public Class frmEdoVendedores
         If aminlb Then Exit Sub
         ctlv = 0
         If ChkSucursales.Checked = True Then
-            seleccionarTodo(_sucursalListBox)
+            seleccionarTodo(lbSucursal)
         Else
-            _sucursalListBox.ClearSelected()
+            lbSucursal.ClearSelected()
         End If
         ctlv = 1
     End Sub
@@ -575,7 +575,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
             dtInfoVts = New DataTable("dtInfoVts")
 
 
-            CrearDtTempDiasPago()
+            CrearDtInfoVts()
             dtInfoVts.Rows.Clear()
             If dr.HasRows Then
                 While dr.Read
@@ -615,7 +615,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
             dr.Close()
         End Try
     End Sub
-    Public Sub CrearDtTempDiasPago()
+    Public Sub CrearDtInfoVts()
         dtInfoVts.Columns.Add("Movimiento_Fact", GetType(String))
         dtInfoVts.Columns.Add("Movimiento_ReFact", GetType(String))
         dtInfoVts.Columns.Add("TipoDocto", GetType(String))
@@ -655,7 +655,7 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ssTab.SelectedIndexChanged
+    Private Sub ssTab_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ssTab.SelectedIndexChanged
         If ssTab.SelectedIndex = 0 Then
 
             ' pnl_Tab2 underlines the VENDEDORES label and Panel6 underlines the statement label.

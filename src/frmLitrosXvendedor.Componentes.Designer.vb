@@ -13,10 +13,10 @@ Partial Class frmLitrosXvendedor
         Me.lbRegion = New System.Windows.Forms.ListBox()
         Me.la1 = New System.Windows.Forms.Label()
         Me.ChkZonas = New System.Windows.Forms.CheckBox()
-        Me.ZonasListBox = New System.Windows.Forms.ListBox()
+        Me.lbZona = New System.Windows.Forms.ListBox()
         Me.la2 = New System.Windows.Forms.Label()
         Me.ChkSucursales = New System.Windows.Forms.CheckBox()
-        Me.SucursalesListBox = New System.Windows.Forms.ListBox()
+        Me.lbSucursal = New System.Windows.Forms.ListBox()
         Me.ChkSegmentos = New System.Windows.Forms.CheckBox()
         Me.lbSegmentos = New System.Windows.Forms.ListBox()
         Me.ChkCanales = New System.Windows.Forms.CheckBox()
@@ -85,8 +85,8 @@ Partial Class frmLitrosXvendedor
         Me.TableLayoutPanel7 = New System.Windows.Forms.TableLayoutPanel()
         Me.Panel34 = New System.Windows.Forms.Panel()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.lblSucursalLitrosToitales = New System.Windows.Forms.Label()
-        Me.lblSucursalPrecioToitales = New System.Windows.Forms.Label()
+        Me.lblSucursalLitrosTotales = New System.Windows.Forms.Label()
+        Me.lblSucursalPrecioTotales = New System.Windows.Forms.Label()
         Me.Panel32 = New System.Windows.Forms.Panel()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.lblMejorSucursal = New System.Windows.Forms.Label()
@@ -142,7 +142,7 @@ Partial Class frmLitrosXvendedor
         Me.lblVendedorArt = New System.Windows.Forms.Label()
         Me.PanelArtCliente = New System.Windows.Forms.Panel()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.lblNombreCleinte = New System.Windows.Forms.Label()
+        Me.lblNombreCliente = New System.Windows.Forms.Label()
         Me.lblLitrosCliente = New System.Windows.Forms.Label()
         Me.SplitContainer4 = New System.Windows.Forms.SplitContainer()
         Me.dgvArticulos = New System.Windows.Forms.DataGridView()
@@ -177,8 +177,8 @@ Partial Class frmLitrosXvendedor
         Me.FrameAcciones.Name = "FrameAcciones"
         Me.FrameAcciones.Size = New System.Drawing.Size(246, 706)
         Me.FrameAcciones.Text = "Filtros"
-        Me.FrameAcciones.Controls.AddRange(New System.Windows.Forms.Control() {Me.labelRegion, Me.ChkRegiones, Me.lbRegion, Me.la1, Me.ChkZonas, Me.ZonasListBox,
-            Me.la2, Me.ChkSucursales, Me.SucursalesListBox, Me.ChkSegmentos, Me.lbSegmentos, Me.ChkCanales, Me.lbCanales, Me.Label15, Me.cmbEmpresas,
+        Me.FrameAcciones.Controls.AddRange(New System.Windows.Forms.Control() {Me.labelRegion, Me.ChkRegiones, Me.lbRegion, Me.la1, Me.ChkZonas, Me.lbZona,
+            Me.la2, Me.ChkSucursales, Me.lbSucursal, Me.ChkSegmentos, Me.lbSegmentos, Me.ChkCanales, Me.lbCanales, Me.Label15, Me.cmbEmpresas,
             Me.lblVendedores, Me.CmbVendedores, Me.Label8, Me.Txtid_cliente, Me.BtnBuscaClienteConsulta, Me.TxtNombreCliente, Me.gbFechas,
             Me.ChkGrafica, Me.ChkGrid, Me.btnBuscar, Me.btnAnterior, Me.Button1})
         Etiqueta(Me.labelRegion, "labelRegion", "Región", 8, 20)
@@ -186,10 +186,10 @@ Partial Class frmLitrosXvendedor
         Lista(Me.lbRegion, "lbRegion", 36, 60)
         Etiqueta(Me.la1, "la1", "Zona", 8, 102)
         Casilla(Me.ChkZonas, "ChkZonas", "Todas", 160, 98)
-        Lista(Me.ZonasListBox, "ZonasListBox", 118, 60)
+        Lista(Me.lbZona, "lbZona", 118, 60)
         Etiqueta(Me.la2, "la2", "Sucursal", 8, 184)
         Casilla(Me.ChkSucursales, "ChkSucursales", "Todas", 160, 180)
-        Lista(Me.SucursalesListBox, "SucursalesListBox", 200, 80)
+        Lista(Me.lbSucursal, "lbSucursal", 200, 80)
         Casilla(Me.ChkSegmentos, "ChkSegmentos", "Segmentos", 8, 284)
         Lista(Me.lbSegmentos, "lbSegmentos", 304, 50)
         Casilla(Me.ChkCanales, "ChkCanales", "Canales", 8, 358)
@@ -318,7 +318,7 @@ Partial Class frmLitrosXvendedor
         Me.TabSucursales.Controls.Add(Me.SplitContainer2)
         Me.TabSucursales.Controls.Add(Me.TableLayoutPanel7)
         Resumen(Me.TableLayoutPanel7, "TableLayoutPanel7", Me.Panel34, Me.Panel32, Me.Panel30)
-        Tarjeta(Me.Panel34, "Panel34", Me.Label16, "Label16", "Total", Me.lblSucursalLitrosToitales, "lblSucursalLitrosToitales", Me.lblSucursalPrecioToitales, "lblSucursalPrecioToitales")
+        Tarjeta(Me.Panel34, "Panel34", Me.Label16, "Label16", "Total", Me.lblSucursalLitrosTotales, "lblSucursalLitrosTotales", Me.lblSucursalPrecioTotales, "lblSucursalPrecioTotales")
         Tarjeta(Me.Panel32, "Panel32", Me.Label14, "Label14", "Mejor sucursal", Me.lblMejorSucursal, "lblMejorSucursal", Me.lblltsMejorSucursal, "lblltsMejorSucursal")
         Tarjeta(Me.Panel30, "Panel30", Me.Label10, "Label10", "Peor sucursal", Me.lblPeorSucursal, "lblPeorSucursal", Me.lblltsPeorSucursal, "lblltsPeorSucursal")
         Me.ColNomSucursal = Columna("ColNomSucursal", "Sucursal", "", 160)
@@ -415,7 +415,7 @@ Partial Class frmLitrosXvendedor
         Me.PanelArtSucursal.Controls.Add(Me.lblArticulosTotalPrecio)
         Tarjeta(Me.PanelArtVendedor, "PanelArtVendedor", Me.Label20, "Label20", "Vendedor", Me.lblVendedorArt, "lblVendedorArt", Nothing, "")
         Me.PanelArtVendedor.Dock = System.Windows.Forms.DockStyle.Left
-        Tarjeta(Me.PanelArtCliente, "PanelArtCliente", Me.Label9, "Label9", "Cliente", Me.lblNombreCleinte, "lblNombreCleinte", Me.lblLitrosCliente, "lblLitrosCliente")
+        Tarjeta(Me.PanelArtCliente, "PanelArtCliente", Me.Label9, "Label9", "Cliente", Me.lblNombreCliente, "lblNombreCliente", Me.lblLitrosCliente, "lblLitrosCliente")
         Me.PanelArtCliente.Dock = System.Windows.Forms.DockStyle.Left
         Me.ColArticulo = Columna("ColArticulo", "Articulo", "", 90)
         Me.ColArticuloDescripcion = Columna("ColArticuloDescripcion", "Descripcion", "", 220)

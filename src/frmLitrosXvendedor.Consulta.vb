@@ -13,7 +13,7 @@ Partial Public Class frmLitrosXvendedor
     ''' Defines the schema of dtInfoVts. CargarDataTable writes to these names, so a renamed column
     ''' must be renamed in both places.
     ''' </summary>
-    Sub CrearDtTempDiasPago()
+    Sub CrearDtInfoVts()
         dtInfoVts.Columns.Add("Movimiento_Fact", GetType(System.String))
         dtInfoVts.Columns.Add("Movimiento_ReFact", GetType(System.String))
         dtInfoVts.Columns.Add("TipoDocto", GetType(System.String))
@@ -103,8 +103,8 @@ Partial Public Class frmLitrosXvendedor
         CargaEmpresas(cmbEmpresas, False)
         ' Assigned after CargaEmpresas, so this company code is the one in effect afterwards.
         Glb_Id_Empresa = "EAGLE"
-        Conexiones.pubRellenarSegmentosCanalaes(lbSegmentos, "SEGMENTO", True)
-        Conexiones.pubRellenarSegmentosCanalaes(lbCanales, "CANAL", True)
+        Conexiones.pubRellenarSegmentosCanales(lbSegmentos, "SEGMENTO", True)
+        Conexiones.pubRellenarSegmentosCanales(lbCanales, "CANAL", True)
 
         ChkSegmentos.Checked = True
         ChkCanales.Checked = True
@@ -186,7 +186,7 @@ Partial Public Class frmLitrosXvendedor
         dtFechaInicio.Value = New DateTime(Now.Year, Now.Month, 1)
 
         Cursor = Cursors.WaitCursor
-        Call initGrficasyGrids()
+        Call initGraficasyGrids()
         Cursor = Cursors.Default
 
     End Sub
@@ -198,10 +198,10 @@ Partial Public Class frmLitrosXvendedor
 
         dr = Conexiones.REP_SP_RPT_VENTAS_DIARIAS_DET(dtVtsSegmentos, dtVtsCanales, dtVtsZonas, dtVtsSucursales, "", "MXN", Pub_FechayHora_Str(dtFechaInicio.Value, 1), Pub_FechayHora_Str(dtFechaFin.Value, 2))
         Try
-            ' A new table is built on every load because CrearDtTempDiasPago adds columns by name.
+            ' A new table is built on every load because CrearDtInfoVts adds columns by name.
             ' Running it twice on the same table would throw DuplicateNameException.
             dtInfoVts = New DataTable("dtInfoVts")
-            CrearDtTempDiasPago()
+            CrearDtInfoVts()
 
             dtInfoVts.Rows.Clear()
 
@@ -313,10 +313,10 @@ Partial Public Class frmLitrosXvendedor
 
         Cursor = Cursors.WaitCursor
         ' Grids and charts are reset before CargaInfo fills them again.
-        initGrficasyGrids()
+        initGraficasyGrids()
         CargaInfo()
         Cursor = Cursors.Default
-        MuestraError("sucursalselected: " & s_id_SucursalSel & "SUCURSALESselected: " & SucursalesListBox.SelectedItems.Count)
+        MuestraError("sucursalselected: " & s_id_SucursalSel & "SUCURSALESselected: " & lbSucursal.SelectedItems.Count)
 
         Me.miBackWorker.CancelarModal()
 

@@ -37,10 +37,10 @@ Partial Class frmLitrosXvendedor
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents ChkSucursales As System.Windows.Forms.CheckBox
     Friend WithEvents la2 As System.Windows.Forms.Label
-    Friend WithEvents SucursalesListBox As System.Windows.Forms.ListBox
+    Friend WithEvents lbSucursal As System.Windows.Forms.ListBox
     Friend WithEvents ChkZonas As System.Windows.Forms.CheckBox
     Friend WithEvents la1 As System.Windows.Forms.Label
-    Friend WithEvents ZonasListBox As System.Windows.Forms.ListBox
+    Friend WithEvents lbZona As System.Windows.Forms.ListBox
     Friend WithEvents ChkRegiones As System.Windows.Forms.CheckBox
     Friend WithEvents labelRegion As System.Windows.Forms.Label
     Friend WithEvents lbRegion As System.Windows.Forms.ListBox

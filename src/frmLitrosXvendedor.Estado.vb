@@ -37,7 +37,7 @@ Partial Public Class frmLitrosXvendedor
     Dim miBackWorker As clases.miBackWorker = New clases.miBackWorker
     Dim _classLog As clases.regLogs = New clases.regLogs
     Dim varchk As Boolean = True
-    Dim _sellerViewState As Integer = 0
+    Dim iCtrlCargaVendedores As Integer = 0
 
     Public Sub New()
         InitializeComponent()

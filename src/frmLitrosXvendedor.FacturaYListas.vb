@@ -22,7 +22,7 @@ Partial Public Class frmLitrosXvendedor
             sr.Close() : webclient.Dispose()
 
             Dim iRows As Integer
-            Dim usuario As String
+            Dim sMovimiento As String
             Dim cbb As String = ""
             Dim CanLetra As String = ""
             Dim tabla As String = ""
@@ -38,10 +38,10 @@ Partial Public Class frmLitrosXvendedor
 
 
             If iRows >= 0 Then
-                usuario = dgvFacturas.Rows(iRows).Cells("ColMovimiento").Value
+                sMovimiento = dgvFacturas.Rows(iRows).Cells("ColMovimiento").Value
 
 
-                dr = Conexiones.SP_ReporteCFDI_33_A(usuario)
+                dr = Conexiones.SP_ReporteCFDI_33_A(sMovimiento)
 
 
                 ' The reader returns one row per invoice line. Header fields are overwritten on
@@ -57,7 +57,6 @@ Partial Public Class frmLitrosXvendedor
                     noCertificado = dr("nocertificado").ToString
                     noCertificadoSAT = dr("nocertificadosat").ToString
                     cadenaSAT = dr("cadenasat").ToString
-                    nombreempresa = dr("nombreempresa").ToString
                     detalle11 = dr("detalle1").ToString
                     telefonoempresa = dr("telefonoempresa").ToString
                     detalle22 = RTrim(dr("detalle2").ToString)
@@ -202,9 +201,7 @@ Partial Public Class frmLitrosXvendedor
                 Texto = Replace(Texto, "$#selloCFD", selloCFD, 1, -1, CompareMethod.Binary) 'Sello CFD
                 Texto = Replace(Texto, "$#SSAT", selloSAT, 1, -1, CompareMethod.Binary) 'Sello SAT
                 Texto = Replace(Texto, "$#CadenaSAT", cadenaSAT, 1, -1, CompareMethod.Binary) 'Cadena original
-                Texto = Replace(Texto, "$#FechaTimbrado", fechatimbrado, 1, -1, CompareMethod.Binary) 'FechaTimbrado
 
-                Texto = Replace(Texto, "$#selloCFD", selloCFD, 1, -1, CompareMethod.Binary) 'Sello CFD
                 Texto = Replace(Texto, "$#noCertificado", noCertificado, 1, -1, CompareMethod.Binary) 'No de certificado
                 Texto = Replace(Texto, "$#NCerSAT", noCertificadoSAT, 1, -1, CompareMethod.Binary) 'No de certificado SAT
 
@@ -334,7 +331,7 @@ L1:
 
         Cursor = Cursors.Default
 
-        MuestraError("Sucursalseleccionada:  " & s_id_SucursalSel & "  sucursales seleccionadas: " & SucursalesListBox.SelectedItems.Count)
+        MuestraError("Sucursalseleccionada:  " & s_id_SucursalSel & "  sucursales seleccionadas: " & lbSucursal.SelectedItems.Count)
 
 ' Both the normal path and any error end here, so the cursor and modal are always restored.
 L1:
@@ -419,10 +416,10 @@ L1:
 
         ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 2)
 
-        Conexiones.SPRellenarListaZonasXRegion(ZonasListBox, dtVtsRegiones)
-        ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
+        Conexiones.SPRellenarListaZonasXRegion(lbZona, dtVtsRegiones)
+        ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
 
-        Conexiones.SPRellenarListaSucursalesXZonas(SucursalesListBox, dtVtsRegiones, dtVtsZonas)
+        Conexiones.SPRellenarListaSucursalesXZonas(lbSucursal, dtVtsRegiones, dtVtsZonas)
 
         ' aminlb is reset before these assignments, so if either box was checked, its handler runs
         ' and may clear that list's selection.
@@ -442,23 +439,23 @@ L1:
         ChkSucursales.Checked = False
     End Sub
 
-    Private Sub lbZona_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ZonasListBox.SelectedIndexChanged
+    Private Sub lbZona_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbZona.SelectedIndexChanged
 
         aminlb = True
 
         ChkZonas.Checked = False
 
-        If ZonasListBox.SelectedItems.Count = 0 Then ChkZonas.Checked = False
-        If ZonasListBox.Items.Count = ZonasListBox.SelectedItems.Count Then ChkZonas.Checked = True
+        If lbZona.SelectedItems.Count = 0 Then ChkZonas.Checked = False
+        If lbZona.Items.Count = lbZona.SelectedItems.Count Then ChkZonas.Checked = True
 
         dtVtsZonas.Rows.Clear()
         dtVtsSucursales.Rows.Clear()
-        ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
+        ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
 
         ' On other tabs the branch list is not refilled, even though dtVtsSucursales has just been
         ' emptied.
         If sNomTab = "Sucursales" Or sNomTab = "Vendedores" Or sNomTab = "Clientes" Then
-            Conexiones.SPRellenarListaSucursalesXZonas(SucursalesListBox, dtVtsRegiones, dtVtsZonas)
+            Conexiones.SPRellenarListaSucursalesXZonas(lbSucursal, dtVtsRegiones, dtVtsZonas)
         End If
 
         aminlb = False
@@ -470,16 +467,16 @@ L1:
         ' While varchk is False, toggling ChkZonas does not change the zone selection.
         If varchk Then
             If ChkZonas.Checked Then
-                seleccionarTodo(ZonasListBox)
+                seleccionarTodo(lbZona)
             Else
-                ZonasListBox.ClearSelected()
+                lbZona.ClearSelected()
             End If
 
         End If
         ChkSucursales.Checked = False
     End Sub
 
-    Private Sub lbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SucursalesListBox.SelectedIndexChanged
+    Private Sub lbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbSucursal.SelectedIndexChanged
 
         aminlb = True
 
@@ -487,18 +484,18 @@ L1:
         ' When iOptCbos is 0, nothing here runs: the branch table, the seller combo and the "all"
         ' checkbox are left as they are.
         If iOptCbos = 1 Then
-            If SucursalesListBox.SelectedItems.Count = 0 Then ChkSucursales.Checked = False
-            If SucursalesListBox.Items.Count = SucursalesListBox.SelectedItems.Count Then ChkSucursales.Checked = True
+            If lbSucursal.SelectedItems.Count = 0 Then ChkSucursales.Checked = False
+            If lbSucursal.Items.Count = lbSucursal.SelectedItems.Count Then ChkSucursales.Checked = True
 
             dtVtsSucursales.Rows.Clear()
-            ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+            ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
             CmbVendedores.Refresh()
 
-            If _sellerViewState = 0 Then
+            If iCtrlCargaVendedores = 0 Then
                 ' Sellers load only once every item is selected. For example, with 5 branches
                 ' seleccionarTodo raises 5 events, and only the fifth has SelectedItems.Count =
                 ' Items.Count.
-                If SucursalesListBox.Items.Count = SucursalesListBox.SelectedItems.Count Then
+                If lbSucursal.Items.Count = lbSucursal.SelectedItems.Count Then
                     Conexiones.RPT_SP_TraerVendedoresXSucursales(dtVtsSucursales, s_Id_ZonaSel, CmbVendedores, True)
                 End If
             End If
@@ -514,14 +511,14 @@ L1:
         ' While this is 0, each item selected by seleccionarTodo raises
         ' lbSucursal_SelectedIndexChanged and may reload sellers. It is set back to 1 afterwards
         ' so manual clicks on branches do not reload them.
-        _sellerViewState = 0
+        iCtrlCargaVendedores = 0
 
         If ChkSucursales.Checked Then
-            seleccionarTodo(SucursalesListBox)
+            seleccionarTodo(lbSucursal)
         Else
-            SucursalesListBox.ClearSelected()
+            lbSucursal.ClearSelected()
         End If
-        _sellerViewState = 1
+        iCtrlCargaVendedores = 1
     End Sub
 
     ''' <summary>

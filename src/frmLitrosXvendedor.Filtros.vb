@@ -27,7 +27,6 @@ Partial Public Class frmLitrosXvendedor
                 cmbEmpresas.Enabled = True
                 CmbVendedores.Enabled = True
                 ChkSucursales.Enabled = True
-                btnBuscar.Enabled = True
                 btnAnterior.Enabled = False
             End If
 
@@ -43,10 +42,10 @@ Partial Public Class frmLitrosXvendedor
                 ChkCanales.Visible = True
                 la2.Visible = False
                 ChkSucursales.Visible = False
-                SucursalesListBox.Visible = False
+                lbSucursal.Visible = False
                 la1.Visible = True
                 ChkZonas.Visible = True
-                ZonasListBox.Visible = True
+                lbZona.Visible = True
                 lblVendedores.Visible = False
                 CmbVendedores.Visible = False
                 Label15.Visible = True
@@ -63,19 +62,19 @@ Partial Public Class frmLitrosXvendedor
                 ' fully selected. Otherwise the lists keep their current items and selection.
                 If NetVariables.glb_iOpc_Click = 1 Then
                     lbRegion.Items.Clear()
-                    ZonasListBox.Items.Clear()
+                    lbZona.Items.Clear()
                     Conexiones.RellenarListaRegiones(lbRegion)
                     seleccionarTodo(lbRegion)
-                    seleccionarTodo(SucursalesListBox)
-                    seleccionarTodo(ZonasListBox)
+                    seleccionarTodo(lbSucursal)
+                    seleccionarTodo(lbZona)
                 Else
                 End If
                 ChkRegiones.Enabled = True
                 ChkZonas.Enabled = True
                 ChkSucursales.Enabled = True
                 lbRegion.Enabled = True
-                ZonasListBox.Enabled = True
-                SucursalesListBox.Enabled = True
+                lbZona.Enabled = True
+                lbSucursal.Enabled = True
                 lbSegmentos.Enabled = True
                 ChkSegmentos.Enabled = True
                 lbCanales.Enabled = True
@@ -89,10 +88,10 @@ Partial Public Class frmLitrosXvendedor
                 ChkRegiones.Visible = True
                 la2.Visible = True
                 ChkSucursales.Visible = True
-                SucursalesListBox.Visible = True
+                lbSucursal.Visible = True
                 la1.Visible = True
                 ChkZonas.Visible = True
-                ZonasListBox.Visible = True
+                lbZona.Visible = True
                 lblVendedores.Visible = False
                 CmbVendedores.Visible = False
                 Label15.Visible = True
@@ -109,30 +108,30 @@ Partial Public Class frmLitrosXvendedor
                 dtVtsRegiones.Rows.Clear()
                 ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 0)
                 dtVtsZonas.Rows.Clear()
-                ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
+                ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
                 dtVtsSucursales.Rows.Clear()
                 If NetVariables.glb_iOpc_Click = 1 Then
                     Conexiones.RellenarListaRegiones(lbRegion)
-                    ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+                    ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
                     seleccionarTodo(lbRegion)
-                    seleccionarTodo(ZonasListBox)
-                    seleccionarTodo(SucursalesListBox)
+                    seleccionarTodo(lbZona)
+                    seleccionarTodo(lbSucursal)
 
                     ' Captured again after the refill, so the tables hold the selection of the
                     ' refilled, fully selected lists.
                     dtVtsRegiones.Rows.Clear()
                     ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 0)
                     dtVtsZonas.Rows.Clear()
-                    ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
+                    ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
                 Else
                     ' Below the top level the filters are locked. The list shows only the zone
                     ' and branch chosen on the previous level.
                     lbRegion.Enabled = False
-                    ZonasListBox.Enabled = False
+                    lbZona.Enabled = False
                     ChkRegiones.Enabled = False
                     ChkZonas.Enabled = False
                     ChkSucursales.Enabled = False
-                    SucursalesListBox.Enabled = False
+                    lbSucursal.Enabled = False
                     lbSegmentos.Enabled = False
                     ChkSegmentos.Enabled = False
                     lbCanales.Enabled = False
@@ -140,20 +139,20 @@ Partial Public Class frmLitrosXvendedor
                     If s_Id_ZonaSel <> "" Then 'si se selecciono una zona
                         ' seleccionarUno is called only when the list has items; an empty zone
                         ' list keeps no selection.
-                        If ZonasListBox.Items.Count <> 0 Then
-                            seleccionarUno(ZonasListBox, s_Id_ZonaSel, "Zona")
+                        If lbZona.Items.Count <> 0 Then
+                            seleccionarUno(lbZona, s_Id_ZonaSel, "Zona")
                         End If
                     End If
                     Dim dt As New DataTable
                     Dim column As New DataColumn("ID", GetType(Integer))
                     dt.Columns.Add(column)
                     If s_id_SucursalSel <> "" Then 'si se selecciono una sucursal
-                        seleccionarUno(SucursalesListBox, s_id_SucursalSel, "Sucursal")
+                        seleccionarUno(lbSucursal, s_id_SucursalSel, "Sucursal")
                     Else
                         ' With no branch chosen, every branch is selected instead, provided
                         ' the list is not empty.
-                        If SucursalesListBox.Items.Count <> 0 Then
-                            seleccionarTodo(SucursalesListBox)
+                        If lbSucursal.Items.Count <> 0 Then
+                            seleccionarTodo(lbSucursal)
                         End If
                     End If
                 End If
@@ -165,10 +164,10 @@ Partial Public Class frmLitrosXvendedor
                 ChkRegiones.Visible = True
                 la2.Visible = True
                 ChkSucursales.Visible = True
-                SucursalesListBox.Visible = True
+                lbSucursal.Visible = True
                 la1.Visible = True
                 ChkZonas.Visible = True
-                ZonasListBox.Visible = True
+                lbZona.Visible = True
                 lblVendedores.Visible = True
                 CmbVendedores.Visible = True
                 Label15.Visible = True
@@ -187,23 +186,23 @@ Partial Public Class frmLitrosXvendedor
                     lbRegion.Items.Clear()
                     Conexiones.RellenarListaRegiones(lbRegion)
                     dtVtsRegiones.Rows.Clear()
-                    ZonasListBox.Items.Clear()
+                    lbZona.Items.Clear()
                     dtVtsZonas.Rows.Clear()
                     dtVtsSucursales.Rows.Clear()
                     seleccionarTodo(lbRegion)
-                    seleccionarTodo(ZonasListBox)
-                    seleccionarTodo(SucursalesListBox)
+                    seleccionarTodo(lbZona)
+                    seleccionarTodo(lbSucursal)
                     ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 0)
-                    ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
-                    ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+                    ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+                    ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
                     Call Conexiones.pubRellenarCboVendedoresOrdenAlfabetico(CmbVendedores, True)
                 Else
                     lbRegion.Enabled = False
-                    ZonasListBox.Enabled = False
+                    lbZona.Enabled = False
                     ChkRegiones.Enabled = False
                     ChkZonas.Enabled = False
                     ChkSucursales.Enabled = False
-                    SucursalesListBox.Enabled = False
+                    lbSucursal.Enabled = False
                     ' Unlike level 3, which forces it off, the vendor combo here follows the
                     ' form's own Enabled state, so a salesperson can still be picked at this
                     ' level.
@@ -212,12 +211,12 @@ Partial Public Class frmLitrosXvendedor
                     ChkSegmentos.Enabled = False
                     lbCanales.Enabled = False
                     ChkCanales.Enabled = False
-                    If SucursalesListBox.Items.Count <> 0 Then
-                        seleccionarUno(SucursalesListBox, s_id_SucursalSel, "Sucursal")
+                    If lbSucursal.Items.Count <> 0 Then
+                        seleccionarUno(lbSucursal, s_id_SucursalSel, "Sucursal")
                     End If
                     ' Refreshes the branch table from the list after the single branch was
                     ' selected, so the search uses only that branch.
-                    ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+                    ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
                 End If
 
             End If
@@ -232,10 +231,10 @@ Partial Public Class frmLitrosXvendedor
                 ChkCanales.Visible = True
                 la2.Visible = True
                 ChkSucursales.Visible = True
-                SucursalesListBox.Visible = True
+                lbSucursal.Visible = True
                 la1.Visible = True
                 ChkZonas.Visible = True
-                ZonasListBox.Visible = True
+                lbZona.Visible = True
                 lblVendedores.Visible = True
                 CmbVendedores.Visible = True
                 Label15.Visible = True
@@ -247,30 +246,30 @@ Partial Public Class frmLitrosXvendedor
                     lbRegion.Items.Clear()
                     Conexiones.RellenarListaRegiones(lbRegion)
                     dtVtsRegiones.Rows.Clear()
-                    ZonasListBox.Items.Clear()
+                    lbZona.Items.Clear()
                     dtVtsZonas.Rows.Clear()
                     dtVtsSucursales.Rows.Clear()
                     seleccionarTodo(lbRegion)
-                    seleccionarTodo(ZonasListBox)
-                    seleccionarTodo(SucursalesListBox)
+                    seleccionarTodo(lbZona)
+                    seleccionarTodo(lbSucursal)
                     ValoresSelecciones(dtVtsRegiones, lbRegion, 0, 0)
-                    ValoresSelecciones(dtVtsZonas, ZonasListBox, 0, 2)
-                    ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+                    ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
+                    ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
                     Call Conexiones.pubRellenarCboVendedoresOrdenAlfabetico(CmbVendedores, True)
                 Else
                     lbRegion.Enabled = False
-                    ZonasListBox.Enabled = False
+                    lbZona.Enabled = False
                     ChkRegiones.Enabled = False
                     ChkZonas.Enabled = False
                     ChkSucursales.Enabled = False
-                    SucursalesListBox.Enabled = False
+                    lbSucursal.Enabled = False
                     CmbVendedores.Enabled = False
                     lbSegmentos.Enabled = False
                     ChkSegmentos.Enabled = False
                     lbCanales.Enabled = False
                     ChkCanales.Enabled = False
 
-                    ValoresSelecciones(dtVtsSucursales, SucursalesListBox, 0, 0)
+                    ValoresSelecciones(dtVtsSucursales, lbSucursal, 0, 0)
                 End If
 
             End If
@@ -289,8 +288,8 @@ Partial Public Class frmLitrosXvendedor
                 ChkRegiones.Visible = False
                 la1.Visible = False
                 la2.Visible = False
-                ZonasListBox.Visible = False
-                SucursalesListBox.Visible = False
+                lbZona.Visible = False
+                lbSucursal.Visible = False
                 ChkSucursales.Visible = False
                 ChkZonas.Visible = False
                 lbSegmentos.Visible = False
@@ -313,14 +312,13 @@ Partial Public Class frmLitrosXvendedor
             gbFechas.Enabled = True
             cmbEmpresas.Enabled = True
             CmbVendedores.Enabled = True
-            btnBuscar.Enabled = True
             btnAnterior.Enabled = False
             ChkRegiones.Enabled = True
             ChkZonas.Enabled = True
             ChkSucursales.Enabled = True
             lbRegion.Enabled = True
-            ZonasListBox.Enabled = True
-            SucursalesListBox.Enabled = True
+            lbZona.Enabled = True
+            lbSucursal.Enabled = True
             lbSegmentos.Enabled = True
             ChkSegmentos.Enabled = True
             lbCanales.Enabled = True
@@ -417,19 +415,19 @@ Partial Public Class frmLitrosXvendedor
         End If
     End Sub
 
-    Private Sub lb1_MouseDown(sender As Object, e As MouseEventArgs) Handles ZonasListBox.MouseDown
+    Private Sub lbZona_MouseDown(sender As Object, e As MouseEventArgs) Handles lbZona.MouseDown
         If Control.ModifierKeys = Keys.Control Or Control.ModifierKeys = Keys.Control Or e.Button = Windows.Forms.MouseButtons.Left Then
-            ZonasListBox.SelectionMode = SelectionMode.MultiExtended
+            lbZona.SelectionMode = SelectionMode.MultiExtended
         ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
-            ZonasListBox.SelectionMode = SelectionMode.MultiSimple
+            lbZona.SelectionMode = SelectionMode.MultiSimple
         End If
     End Sub
 
-    Private Sub lb2_MouseDown(sender As Object, e As MouseEventArgs) Handles SucursalesListBox.MouseDown
+    Private Sub lbSucursal_MouseDown(sender As Object, e As MouseEventArgs) Handles lbSucursal.MouseDown
         If Control.ModifierKeys = Keys.Control Or Control.ModifierKeys = Keys.Control Or e.Button = Windows.Forms.MouseButtons.Left Then
-            SucursalesListBox.SelectionMode = SelectionMode.MultiExtended
+            lbSucursal.SelectionMode = SelectionMode.MultiExtended
         ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
-            SucursalesListBox.SelectionMode = SelectionMode.MultiSimple
+            lbSucursal.SelectionMode = SelectionMode.MultiSimple
         End If
     End Sub
 

@@ -45,7 +45,7 @@ Partial Public Class frmLitrosXvendedor
     ''' Empties every grid, totals grid and chart, colours the series and shows the page of the
     ''' level the form works at.
     ''' </summary>
-    Sub initGrficasyGrids()
+    Sub initGraficasyGrids()
         For Each dgv As DataGridView In {dgvZonas, dgvZonasT, dgvSucursales, dgvSucursalest, dgvvendedores, dgvvendedorest,
                                          dgvClientes, dgvClientest, dgvArticulos, dgvArticulost, dgvFacturas, dgvFacturasT}
             dgv.Rows.Clear()

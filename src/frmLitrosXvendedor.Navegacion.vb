@@ -15,14 +15,14 @@ Partial Public Class frmLitrosXvendedor
 
         dgvvendedores.Rows.Clear()
         ' Stays "*" (every seller) when the combo shows SELECCIONAR or is blank.
-        Dim VendorId As String = "*"
+        Dim sIdVendedor As String = "*"
         If CmbVendedores.Text <> "SELECCIONAR" Then
 
-            If Len(Trim(Me.CmbVendedores.Text)) > 0 Then VendorId = CmbVendedores.SelectedValue.ToString()
+            If Len(Trim(Me.CmbVendedores.Text)) > 0 Then sIdVendedor = CmbVendedores.SelectedValue.ToString()
         End If
 
 
-        ' VendorId is used as a Like pattern rather than as a plain string, so *, ?, # or brackets
+        ' sIdVendedor is used as a Like pattern rather than as a plain string, so *, ?, # or brackets
         ' in it act as wildcards.
         Dim query = From x In dtInfoVts
                     Select Id_Zona = x.Field(Of String)("Id_Zona"),
@@ -33,7 +33,7 @@ Partial Public Class frmLitrosXvendedor
                            Litros = x.Field(Of Double)("Litros"),
                            ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"),
                            ImpConIVA = x.Field(Of Double)("Importe_con_IVA")
-                    Where (id_Vendedor Like VendorId) And (Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "")
+                    Where (id_Vendedor Like sIdVendedor) And (Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "")
 
 
         ' One group per seller id. The seller's name, and so its chart label, comes from the
@@ -44,7 +44,7 @@ Partial Public Class frmLitrosXvendedor
         Dim TotalLts As Double = 0
 
         Dim ImporteSinIVA As Double
-        Dim TotalImpIVA As Double = 0
+        Dim ImporteConIVA As Double = 0
 
         Dim ltMejor As Double = 0
 
@@ -60,14 +60,14 @@ Partial Public Class frmLitrosXvendedor
             litrosVendedor = nombre.Sum(Function(row) row.Litros)
 
             ImporteSinIVA = nombre.Sum(Function(row) row.ImpSinIVA)
-            ' Despite its name, this holds only the current seller's amount with IVA and is
-            ' overwritten on every group. The total shown on screen is totalImporte, which
+            ' This holds only the current seller's amount with IVA and is overwritten on every
+            ' group. The total shown on screen is totalImporte, which
             ' excludes IVA.
-            TotalImpIVA = nombre.Sum(Function(row) row.ImpConIVA)
+            ImporteConIVA = nombre.Sum(Function(row) row.ImpConIVA)
 
 
 
-            dgvvendedores.Rows.Add({nombre.First.id_Vendedor, nombre.First.Vendedor, litrosVendedor, ImporteSinIVA, TotalImpIVA})
+            dgvvendedores.Rows.Add({nombre.First.id_Vendedor, nombre.First.Vendedor, litrosVendedor, ImporteSinIVA, ImporteConIVA})
             ' The comparison is strict and starts from 0. Ties keep the seller met first, and if
             ' no seller sells more than 0 liters, MejorVendedor stays empty and the label shows
             ' 0.00.
@@ -482,7 +482,7 @@ errores:
                 ' Copied from the customer-level labels that the seller drill-down filled.
                 lblSucursalArt.Text = lblSucursalCliente.Text
                 lblVendedorArt.Text = lblvendedor.Text
-                lblNombreCleinte.Text = cliente
+                lblNombreCliente.Text = cliente
                 lblLitrosCliente.Text = String.Concat(litros.ToString("N2"), " Lts")
 
                 ModificarTamañoEtiquetasArticulos()
@@ -554,7 +554,7 @@ errores:
                 ' same branch, seller and customer.
                 lblFacSucursal.Text = lblSucursalCliente.Text
                 lblFacVendedor.Text = lblvendedor.Text
-                lblFacCliente.Text = lblNombreCleinte.Text
+                lblFacCliente.Text = lblNombreCliente.Text
                 lblFacArticulo.Text = id_Articulo
                 lblFacDescripcion.Text = descripcion
 

@@ -7,8 +7,8 @@ Partial Class frmLitrosXvendedor
     Friend WithEvents Panel33 As System.Windows.Forms.Panel
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Panel34 As System.Windows.Forms.Panel
-    Friend WithEvents lblSucursalPrecioToitales As System.Windows.Forms.Label
-    Friend WithEvents lblSucursalLitrosToitales As System.Windows.Forms.Label
+    Friend WithEvents lblSucursalPrecioTotales As System.Windows.Forms.Label
+    Friend WithEvents lblSucursalLitrosTotales As System.Windows.Forms.Label
     Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
     Friend WithEvents Panel35 As System.Windows.Forms.Panel
     Friend WithEvents Label16 As System.Windows.Forms.Label
@@ -49,7 +49,7 @@ Partial Class frmLitrosXvendedor
     Friend WithEvents TableLayoutPanel10 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents PanelArtCliente As System.Windows.Forms.Panel
     Friend WithEvents lblLitrosCliente As System.Windows.Forms.Label
-    Friend WithEvents lblNombreCleinte As System.Windows.Forms.Label
+    Friend WithEvents lblNombreCliente As System.Windows.Forms.Label
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
     Friend WithEvents Label9 As System.Windows.Forms.Label

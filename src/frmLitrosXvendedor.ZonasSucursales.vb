@@ -109,7 +109,7 @@ ErrChartZona:
                 GraficaSucursal.Series("Precio").Points.AddXY(gdr.Cells("ColNomSucursal").Value.ToString, gdr.Cells("ColltsPrecio").Value)
             Next
         Else
-            lblSucursalLitrosToitales.Text = "0 Lts"
+            lblSucursalLitrosTotales.Text = "0 Lts"
             lblMejorSucursal.Text = ""
             lblltsMejorSucursal.Text = ""
             lblPeorSucursal.Text = ""
@@ -155,7 +155,7 @@ ErrChartSucursales:
                 GraficaSucursal.Series("Precio").Points.AddXY(gdr.Cells("ColNomSucursal").Value.ToString, gdr.Cells("ColltsPrecio").Value)
             Next
         Else
-            lblSucursalLitrosToitales.Text = "0 Lts"
+            lblSucursalLitrosTotales.Text = "0 Lts"
             lblMejorSucursal.Text = ""
             lblltsMejorSucursal.Text = ""
             lblPeorSucursal.Text = ""
@@ -196,36 +196,36 @@ ErrConAzonasT:
         Dim ventaT As Double = 0.0
         Dim lts As Double = 0.0
         Dim importe As Double = 0.0
-        Dim impor As Double = 0.0
-        Dim ltst As Double = 0.0
+        Dim importeConIVA As Double = 0.0
+        Dim ltsMejor As Double = 0.0
         Dim ltsTotal As Double = 0.0
-        Dim ltst2 As Double = 0.0
+        Dim ltsPeor As Double = 0.0
         Dim zonaS As String = ""
         Dim zonaM As String = ""
 
         For Each Datos In Group
             lts = Datos.Sum(Function(row) row.Litros)
             importe = Datos.Sum(Function(row) row.ImpSinIVA)
-            impor = Datos.Sum(Function(row) row.ImpConIVA)
+            importeConIVA = Datos.Sum(Function(row) row.ImpConIVA)
 
             ' Row layout: id, name, litres, amount without tax, 0, 0, amount with tax. Columns 4
             ' and 5 are always 0 here, so their totals are 0 as well.
-            dgvZonas.Rows.Add(Datos.First().Id_Zona.ToString, Datos.First().Zona.ToString, lts, importe, 0, 0, impor)
+            dgvZonas.Rows.Add(Datos.First().Id_Zona.ToString, Datos.First().Zona.ToString, lts, importe, 0, 0, importeConIVA)
 
             ' The best tracker starts at 0, so if no group sums above 0 the best name stays empty
             ' and shows 0.00 Lts. On ties the first group reached is kept.
-            If ltst < lts Then
-                ltst = lts
+            If ltsMejor < lts Then
+                ltsMejor = lts
                 zonaM = Datos.First().Zona.ToString
             End If
 
             ' The first group sets the worst tracker; a later group replaces it only with fewer
             ' litres. With group sums 120, 0, 80 the worst goes 120, then 0, and stays 0.
             If zonaS = "" Then
-                ltst2 = lts
+                ltsPeor = lts
                 zonaS = Datos.First().Zona.ToString
-            ElseIf ltst2 > lts Then
-                ltst2 = lts
+            ElseIf ltsPeor > lts Then
+                ltsPeor = lts
                 zonaS = Datos.First().Zona.ToString
             End If
 
@@ -238,9 +238,9 @@ ErrConAzonasT:
         lblZonaVentaTotal.Text = "$ " & ventaT.ToString("N2")
         lblZonaLitrosTotales.Text = ltsTotal.ToString("N2") & " Lts"
         lblMejorZona.Text = zonaM
-        lblLtsMejorZona.Text = ltst.ToString("N2") & " Lts"
+        lblLtsMejorZona.Text = ltsMejor.ToString("N2") & " Lts"
         lblPeorZona.Text = zonaS
-        lblLtsPeorZona.Text = ltst2.ToString("N2") & " Lts"
+        lblLtsPeorZona.Text = ltsPeor.ToString("N2") & " Lts"
         ' With no groups the sort is skipped and only the totals row of the previous query is
         ' cleared.
         If dgvZonas.Rows.Count = 0 Then
@@ -280,47 +280,47 @@ ErrConAzonasT:
         Dim ventaT As Double = 0.0
         Dim lts As Double = 0.0
         Dim importe As Double = 0.0
-        Dim impor As Double = 0.0
-        Dim ltst As Double = 0.0
+        Dim importeConIVA As Double = 0.0
+        Dim ltsMejor As Double = 0.0
         Dim ltsTotal As Double = 0.0
-        Dim ltst2 As Double = 0.0
-        Dim ZsucursalS As String = ""
+        Dim ltsPeor As Double = 0.0
+        Dim sucursalS As String = ""
         Dim sucursalM As String = ""
 
         For Each Datos In Group
             lts = Datos.Sum(Function(row) row.Litros)
             importe = Datos.Sum(Function(row) row.ImpSinIVA)
-            impor = Datos.Sum(Function(row) row.ImpConIVA)
+            importeConIVA = Datos.Sum(Function(row) row.ImpConIVA)
 
             ' Row layout: branch, litres, amount without tax, 0, 0, amount with tax. Column 1 is
             ' the sort key and indexes 1 to 5 feed the totals row.
-            dgvSucursales.Rows.Add(Datos.First().Sucursal.ToString, lts, importe, 0, 0, impor)
+            dgvSucursales.Rows.Add(Datos.First().Sucursal.ToString, lts, importe, 0, 0, importeConIVA)
 
-            If ltst < lts Then
-                ltst = lts
+            If ltsMejor < lts Then
+                ltsMejor = lts
                 sucursalM = Datos.First().Sucursal.ToString
             End If
 
             ' Same rule as the zone view: the first branch sets the worst, and only a branch with
             ' fewer litres replaces it.
-            If ZsucursalS = "" Then
-                ltst2 = lts
-                ZsucursalS = Datos.First().Sucursal.ToString
-            ElseIf ltst2 > lts Then
-                ltst2 = lts
-                ZsucursalS = Datos.First().Sucursal.ToString
+            If sucursalS = "" Then
+                ltsPeor = lts
+                sucursalS = Datos.First().Sucursal.ToString
+            ElseIf ltsPeor > lts Then
+                ltsPeor = lts
+                sucursalS = Datos.First().Sucursal.ToString
             End If
 
             ltsTotal += lts
             ventaT += importe
         Next
 
-        lblSucursalPrecioToitales.Text = "$ " & ventaT.ToString("N2")
-        lblSucursalLitrosToitales.Text = ltsTotal.ToString("N2") & " Lts"
+        lblSucursalPrecioTotales.Text = "$ " & ventaT.ToString("N2")
+        lblSucursalLitrosTotales.Text = ltsTotal.ToString("N2") & " Lts"
         lblMejorSucursal.Text = sucursalM
-        lblltsMejorSucursal.Text = ltst.ToString("N2") & " Lts"
-        lblPeorSucursal.Text = ZsucursalS
-        lblltsPeorSucursal.Text = ltst2.ToString("N2") & " Lts"
+        lblltsMejorSucursal.Text = ltsMejor.ToString("N2") & " Lts"
+        lblPeorSucursal.Text = sucursalS
+        lblltsPeorSucursal.Text = ltsPeor.ToString("N2") & " Lts"
 
         If dgvSucursales.Rows.Count = 0 Then
             dgvSucursalest.Rows.Clear()

@@ -9,7 +9,6 @@ Public Class frmPeriodosResumen
     ''' headed "Dia" and a last column of percentages ending in "%".
     ''' </summary>
     Private Sub frmPeriodosResumen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim dt As New DataTable()
         Dim dtR As New DataTable()
         Dim dtResumen As New DataTable()
         For Each column As DataGridViewColumn In DataGridT.Columns
@@ -29,25 +28,25 @@ Public Class frmPeriodosResumen
             dtR.Rows.Add(dataRow)
         Next
 
-        Dim sumOneSeventh As DataRow = obtSum(dtR, dtResumen, 0, 6)
-        Dim sumSecondSeventh As DataRow = obtSum(dtR, dtResumen, 7, 13)
-        Dim sumThird As DataRow = obtSum(dtR, dtResumen, 14, 20)
+        Dim sumDias01a07 As DataRow = obtSum(dtR, dtResumen, 0, 6)
+        Dim sumDias08a14 As DataRow = obtSum(dtR, dtResumen, 7, 13)
+        Dim sumDias15a21 As DataRow = obtSum(dtR, dtResumen, 14, 20)
         ' Days 22 to 31 are rows 21 to 30, ten rows, so the last period is longer than the others.
-        Dim sumFourth As DataRow = obtSum(dtR, dtResumen, 21, 30)
+        Dim sumDias22a31 As DataRow = obtSum(dtR, dtResumen, 21, 30)
 
-        dtResumen.Rows.Add(sumOneSeventh)
-        dtResumen.Rows.Add(sumSecondSeventh)
-        dtResumen.Rows.Add(sumThird)
-        dtResumen.Rows.Add(sumFourth)
+        dtResumen.Rows.Add(sumDias01a07)
+        dtResumen.Rows.Add(sumDias08a14)
+        dtResumen.Rows.Add(sumDias15a21)
+        dtResumen.Rows.Add(sumDias22a31)
         dtResumen.Rows(0)("Dia") = "01-07"
         dtResumen.Rows(1)("Dia") = "08-14"
         dtResumen.Rows(2)("Dia") = "15-21"
         dtResumen.Rows(3)("Dia") = "22-31"
 
-        Dim totalColumnsResument As Integer = dtResumen.Columns.Count
+        Dim totalColumnsResumen As Integer = dtResumen.Columns.Count
         Dim rowTotalResumen As DataRow = dtResumen.NewRow()
 
-        For column As Integer = 1 To totalColumnsResument - 1
+        For column As Integer = 1 To totalColumnsResumen - 1
             Dim totalColumna As Decimal = 0
             For Each row As DataRow In dtResumen.Rows
                 Dim result As String = row(column).ToString()
@@ -63,16 +62,16 @@ Public Class frmPeriodosResumen
         dtResumen.Rows(4)("Dia") = "Total"
         DGV_periodos.DataSource = dtResumen
     End Sub
-    Private Function obtSum(dataTable As DataTable, dataTableResumen As DataTable, n1 As Integer, n2 As Integer) As DataRow
+    Private Function obtSum(dataTable As DataTable, dataTableResumen As DataTable, filaInicio As Integer, filaFin As Integer) As DataRow
         Dim sumRow As DataRow = dataTableResumen.NewRow()
         Dim numColumns As Integer = dataTable.Columns.Count
-        Dim sumLitros As Double
+        Dim sumPorcentaje As Double
 
         ' Columns 1 to count-2 hold litres. Text that does not parse, including empty cells, adds
         ' 0. Column 0 is left for the period label.
         For column As Integer = 1 To numColumns - 2
             Dim columnSum As Double = 0
-            For row As Integer = n1 To n2
+            For row As Integer = filaInicio To filaFin
                 Dim cellValue As String = dataTable.Rows(row)(column).ToString()
                 Dim value As Double
                 If Double.TryParse(cellValue, value) Then
@@ -82,17 +81,17 @@ Public Class frmPeriodosResumen
             sumRow(column) = columnSum
         Next
 
-        sumLitros = 0
-        For row As Integer = n1 To n2
+        sumPorcentaje = 0
+        For row As Integer = filaInicio To filaFin
             Dim cellValue As String = dataTable.Rows(row)(numColumns - 1).ToString()
             Dim percentValue As Double
             If Double.TryParse(cellValue.TrimEnd("%"c), percentValue) Then
-                sumLitros += percentValue
+                sumPorcentaje += percentValue
             End If
         Next
 
         ' Example: "10.5%" and "2%" give "12.5%".
-        sumRow(numColumns - 1) = CStr(sumLitros) + "%"
+        sumRow(numColumns - 1) = CStr(sumPorcentaje) + "%"
         Return sumRow
     End Function
 

@@ -36,7 +36,7 @@ Public Class EdoVendedoresTests
         Dim frm As New frmEdoVendedores
         frm.Show()
         Dialogos.Procesar()
-        Dim sucursales = Ctl(Of ListBox)(frm, "_sucursalListBox")
+        Dim sucursales = Ctl(Of ListBox)(frm, "lbSucursal")
         sucursales.ClearSelected()
         sucursales.SetSelected(sucursales.Items.IndexOf("EDO SUCURSAL"), True)
         Ctl(Of DateTimePicker)(frm, "dtFechaInicio").Value = If(desde = Nothing, New Date(2025, 1, 1), desde)

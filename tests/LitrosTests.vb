@@ -74,7 +74,7 @@ Public Class LitrosTests
             Assert.Equal("LTS MONTERREY", Ctl(Of Label)(frm, "lblMejorSucursal").Text)
             Assert.Equal("300.00 Lts", Ctl(Of Label)(frm, "lblltsPeorSucursal").Text)
             Assert.Equal("LTS MERIDA", Ctl(Of Label)(frm, "lblPeorSucursal").Text)
-            Assert.Equal("8,900.00 Lts", Ctl(Of Label)(frm, "lblSucursalLitrosToitales").Text)
+            Assert.Equal("8,900.00 Lts", Ctl(Of Label)(frm, "lblSucursalLitrosTotales").Text)
             Dim grafica = Ctl(Of Chart)(frm, "GraficaSucursal")
             Assert.Equal({7400.0, 1200.0, 300.0}, grafica.Series("Litros").Points.Select(Function(p) p.YValues(0)))
             Assert.Equal(3, grafica.Series("Precio").Points.Count)
@@ -89,7 +89,7 @@ Public Class LitrosTests
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
             Assert.Equal({"LTS MONTERREY|6600"}, Filas(frm, "dgvSucursales", 0, 1))
             segmentos.SetSelected(segmentos.Items.IndexOf("LTS MENUDEO"), True)
-            Dim sucursales = Ctl(Of ListBox)(frm, "SucursalesListBox")
+            Dim sucursales = Ctl(Of ListBox)(frm, "lbSucursal")
             sucursales.ClearSelected()
             sucursales.SetSelected(sucursales.Items.IndexOf("LTS MERIDA"), True)
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
@@ -114,7 +114,7 @@ Public Class LitrosTests
             DobleClic(frm, "dgvClientes", 1, "LTS TRANSPORTES TRES")
             Assert.Equal("TabArticulos", Pagina(frm))
             Assert.Equal({"LTA1|2000|80000", "LTA2|500|20000.25"}, Filas(frm, "dgvArticulos", 0, 2, 3))
-            Assert.Equal("LTS TRANSPORTES TRES", Ctl(Of Label)(frm, "lblNombreCleinte").Text)
+            Assert.Equal("LTS TRANSPORTES TRES", Ctl(Of Label)(frm, "lblNombreCliente").Text)
             DobleClic(frm, "dgvArticulos", 0, "LTA1")
             Assert.Equal("TabFacturas", Pagina(frm))
             Assert.Equal({"LTS-0003|1003|1200|48000|36000|0.25", "LTS-0004|1004|800|32000|24000|0.25"}, Filas(frm, "dgvFacturas", 1, 3, 5, 6, 7, 8))
@@ -181,7 +181,7 @@ Public Class LitrosTests
             Ctl(Of Button)(frm, "btnBuscar").PerformClick()
             Assert.Equal({"No se encontraron Registros"}, d.Textos)
             Assert.Empty(Filas(frm, "dgvSucursales", 0))
-            Assert.Equal("0 Lts", Ctl(Of Label)(frm, "lblSucursalLitrosToitales").Text)
+            Assert.Equal("0 Lts", Ctl(Of Label)(frm, "lblSucursalLitrosTotales").Text)
         End Using
     End Sub
 
