@@ -734,7 +734,6 @@ Public Class frmDesempeño
 
                 contenido = Replace(contenido, "$#tvendedor", "", 1)
                 Dim bcol1, bcol2, bcol3, bcol4, bcol5 As String
-                Dim auxbool As Boolean = True
 
                 encabezado += "<th scope="" col""> Sucursal</th>"
                 encabezado += "<th scope="" col"" style="" text-align:left"">Nombre del Vendedor</th>     "
@@ -830,7 +829,6 @@ Public Class frmDesempeño
 
                 contenido = Replace(contenido, "$#tvendedor", Ven, 1)
                 Dim bcol1, bcol2 As String
-                Dim auxbool As Boolean = True
 
                 encabezado += "<th scope="" col"" style="" text-align:left"">Nombre del Cliente</th> "
                 encabezado += "<th scope="" col"" style="" text-align:Right"">Ventas Reales</th>  "
@@ -1147,11 +1145,9 @@ L2:
         End If
         If e.ColumnIndex = 0 AndAlso (Not e.RowIndex = -1) Then
 
-            Dim index As Integer = 0
             Using gridBrush As Brush = New SolidBrush(dgvDesempeño.GridColor), backColorBrush As Brush = New SolidBrush(e.CellStyle.BackColor)
                 Using gridLinePen As Pen = New Pen(gridBrush)
                     e.Graphics.FillRectangle(backColorBrush, e.CellBounds)
-                    index += 1
 
                     ' A separator is drawn under the branch cell where the next row's branch
                     ' differs. The last two rows never get it.
@@ -1162,9 +1158,6 @@ L2:
 
                     e.Graphics.DrawLine(gridLinePen, e.CellBounds.Right - 1, e.CellBounds.Top, e.CellBounds.Right - 1, e.CellBounds.Bottom)
                     Dim stringFormat As New StringFormat()
-                    Dim flsg As System.Drawing.StringFormatFlags
-                    flsg = New StringFormatFlags()
-                    flsg = CInt(CStr(1) + CStr(4) + CStr(16))
                     stringFormat.Alignment = StringAlignment.Near
 
                     stringFormat.LineAlignment = StringAlignment.Near
@@ -1230,8 +1223,8 @@ L2:
         sSql += " And id_region<>'00' "
         sSql += " Order By Region asc "
 
-        Dim Tipos_Act As New SqlClient.SqlCommand(sSql, Conexiones.Glb_cnnServer())
-        Dim dr As SqlClient.SqlDataReader = Tipos_Act.ExecuteReader
+        Dim cmd As New SqlClient.SqlCommand(sSql, Conexiones.Glb_cnnServer())
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
         If dr.HasRows Then
             Do While dr.Read
                 ' The format "id  name" is what ValoresSelecciones (first two characters) and
@@ -1240,10 +1233,10 @@ L2:
                 Lista.Items.Add(regionName)
             Loop
         End If
-        dr.Close() : Tipos_Act = Nothing : dr = Nothing
+        dr.Close() : cmd = Nothing : dr = Nothing
         Exit Sub
 L2:
-        Tipos_Act = Nothing : dr = Nothing
+        cmd = Nothing : dr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( CargaTiposActividades )")
     End Sub
@@ -1258,8 +1251,8 @@ L2:
         sSql += " Where Estatus = 'ACTIVO'"
         sSql += " Order By zona ASC "
 
-        Dim Tipos_Act As New SqlClient.SqlCommand(sSql, Conexiones.Glb_cnnServer())
-        Dim dr As SqlClient.SqlDataReader = Tipos_Act.ExecuteReader
+        Dim cmd As New SqlClient.SqlCommand(sSql, Conexiones.Glb_cnnServer())
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
         If dr.HasRows Then
             Do While dr.Read
                 ' Zone items are "id-zona"; ValoresSelecciones keeps the first two characters.
@@ -1267,10 +1260,10 @@ L2:
                 Lista.Items.Add(zonaName)
             Loop
         End If
-        dr.Close() : Tipos_Act = Nothing : dr = Nothing
+        dr.Close() : cmd = Nothing : dr = Nothing
         Exit Sub
 L2:
-        Tipos_Act = Nothing : dr = Nothing
+        cmd = Nothing : dr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( CargaTiposActividades )")
     End Sub

@@ -57,7 +57,6 @@ Public Class frmEdoVendedores
         ValoresSelecciones(dtVtsRegiones, lbRegion, 0)
         ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
         ValoresSelecciones(dtVtsSucursales, lbSucursal, 0)
-        Me.Cursor = Cursors.WaitCursor
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -70,7 +69,6 @@ Public Class frmEdoVendedores
             btnBuscar.Enabled = True
             gbFechas.Enabled = True
             ChkSucursales.Enabled = True
-            btnBuscar.Enabled = True
             lbRegion.Visible = True
             labelRegion.Visible = True
             ChkRegiones.Visible = True
@@ -99,9 +97,7 @@ Public Class frmEdoVendedores
             ValoresSelecciones(dtVtsZonas, lbZona, 0, 2)
             ValoresSelecciones(dtVtsSucursales, lbSucursal, 0)
             btnBuscar.Enabled = True
-            btnBuscar.Enabled = True
             gbFechas.Enabled = True
-            btnBuscar.Enabled = True
             ChkRegiones.Enabled = True
             ChkZonas.Enabled = True
             ChkSucursales.Enabled = True
@@ -196,19 +192,19 @@ Public Class frmEdoVendedores
                         DataGridViewPaintParts.ErrorIcon Or
                         DataGridViewPaintParts.Focus Or
                         DataGridViewPaintParts.SelectionBackground)
-            Dim boderPen As New Pen(Color.Black)
-            boderPen.Width = 0.2
-            e.Graphics.DrawLine(boderPen,
+            Dim borderPen As New Pen(Color.Black)
+            borderPen.Width = 0.2
+            e.Graphics.DrawLine(borderPen,
     e.CellBounds.Left,
     e.CellBounds.Top,
     e.CellBounds.Right,
     e.CellBounds.Top)
-            e.Graphics.DrawLine(boderPen,
+            e.Graphics.DrawLine(borderPen,
     e.CellBounds.Left,
     e.CellBounds.Top + 2,
     e.CellBounds.Right,
     e.CellBounds.Top + 2)
-            boderPen.Dispose()
+            borderPen.Dispose()
             e.Handled = True
         End If
     End Sub
@@ -217,19 +213,16 @@ Public Class frmEdoVendedores
         ' The operating-profit row is boxed in red. The width stops at the visible columns, inset
         ' by one pixel.
         If e.RowIndex = DGV_clientes.Rows.Count - 1 Then
-            Dim boderPen1 As New Pen(Color.Red, 1)
+            Dim borderPen As New Pen(Color.Red, 1)
             Dim Rect As New Rectangle(e.RowBounds.Left, e.RowBounds.Top,
     DGV_clientes.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 1, e.RowBounds.Height - 1)
             Rect.Inflate(-1, -1)
-            e.Graphics.DrawRectangle(boderPen1, Rect)
-            boderPen1.Dispose()
+            e.Graphics.DrawRectangle(borderPen, Rect)
+            borderPen.Dispose()
         End If
         ' The new row background takes effect the next time the row is painted.
         If e.RowIndex = 3 Or e.RowIndex = DGV_clientes.Rows.Count - 1 Or e.RowIndex = DGV_clientes.Rows.Count - 3 Then
-            Dim style As DataGridViewCellStyle
-            Dim dvRow As DataGridViewRow = DGV_clientes.Rows(e.RowIndex)
-            style = dvRow.DefaultCellStyle
-            style.BackColor = Color.FromArgb(221, 234, 247)
+            DGV_clientes.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.FromArgb(221, 234, 247)
         End If
     End Sub
 
@@ -365,12 +358,12 @@ Public Class frmEdoVendedores
     ''' <summary>
     ''' This packs the month range, the year range and the seller id for the worker thread.
     ''' </summary>
-    Private Structure MyParameters
-        Dim Param1 As Integer
-        Dim Param2 As Integer
-        Dim Param3 As Integer
-        Dim Param4 As Integer
-        Dim Param5 As String
+    Private Structure ParametrosEstado
+        Dim MesInicio As Integer
+        Dim MesFinal As Integer
+        Dim AnioInicio As Integer
+        Dim AnioFinal As Integer
+        Dim IdVendedor As String
     End Structure
 
     Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
@@ -398,51 +391,47 @@ Public Class frmEdoVendedores
             ' Costo or Litros makes Field throw, and the whole search ends in the error message
             ' below.
             Dim query = (From x In dtInfoVts.AsEnumerable() Select New With {.Id_Zona = x.Field(Of String)("Id_Zona"), .Zona = x.Field(Of String)("Zona"), .Sucursal = x.Field(Of String)("Sucursal"), .id_Vendedor = x.Field(Of String)("ID_Vendedor"), .Vendedor = x.Field(Of String)("Vendedor"), .Litros = x.Field(Of Double)("Litros"), .ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"), .ImpConIVA = x.Field(Of Double)("Importe_con_IVA"), .CostoC = CDbl(x.Field(Of Decimal)("Costo")), .GastoTT = If(Double.TryParse(x.Field(Of String)("GastoTT"), 0), Double.Parse(x.Field(Of String)("GastoTT")), 0)}).Where(Function(s) s.Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "").Where(Function(s) s.id_Vendedor = v Or v = "0").Where(Function(s) s.Id_Zona = s_Id_ZonaSel Or s_Id_ZonaSel = "").GroupBy(Function(C) C.id_Vendedor)
-            Dim utilidadbruta As Double = 0.0
-            Dim limite As Double = 0.0
-            Dim limite2 As Double = 0.0
+            Dim utilidadMejor As Double = 0.0
+            Dim utilidadPeor As Double = 0.0
             Dim mejorvendedor As String = ""
             Dim peorvendedor As String = ""
             Dim isFirstRecord As Boolean = True
-            Dim suma As Double = 0
-            Dim sumaa As Double = 0
-            Dim sumab As Double = 0
-            Dim sumac As Double = 0
-            Dim sumad As Double = 0
-            Dim sumae As Double = 0
+            Dim ventas As Double = 0
+            Dim gastos As Double = 0
+            Dim costo As Double = 0
             For Each fq In query
-                sumae = fq.Sum(Function(row) row.CostoC)
-                sumab = fq.Sum(Function(row) row.ImpSinIVA)
+                costo = fq.Sum(Function(row) row.CostoC)
+                ventas = fq.Sum(Function(row) row.ImpSinIVA)
                 ' Expenses come only from the first row of each group and are not summed, so the
                 ' figure is treated as one total per seller.
-                sumac = fq.First().GastoTT
+                gastos = fq.First().GastoTT
                 ' Gross profit is rounded to 3 decimals and operating profit to a whole number.
                 ' For example, sales 1500.40, cost 1000.10 and expenses 200.00 give a gross of
                 ' 500.3 and an operating profit of 300.
-                dgvvendedores.Rows.Add(fq.First().id_Vendedor, fq.First().Vendedor, Math.Round(sumab - sumae, 3), sumac, Math.Round(sumab - sumae - sumac))
-                ' limite starts at 0, so a best seller is named only when someone's profit is
+                dgvvendedores.Rows.Add(fq.First().id_Vendedor, fq.First().Vendedor, Math.Round(ventas - costo, 3), gastos, Math.Round(ventas - costo - gastos))
+                ' utilidadMejor starts at 0, so a best seller is named only when someone's profit is
                 ' above zero. If every profit is zero or negative, the label stays empty and shows
                 ' $0.00. On ties the earlier seller wins.
-                If limite < Math.Round(sumab - sumae - sumac) Then
-                    limite = Math.Round(sumab - sumae - sumac)
+                If utilidadMejor < Math.Round(ventas - costo - gastos) Then
+                    utilidadMejor = Math.Round(ventas - costo - gastos)
                     mejorvendedor = fq.First().Vendedor.ToString()
 
                 End If
                 ' The first seller seeds the worst value, so a negative profit can become the
                 ' minimum. Later sellers replace it only when strictly lower.
-                If limite2 = 0 And isFirstRecord = True Then
-                    limite2 = Math.Round(sumab - sumae - sumac)
+                If utilidadPeor = 0 And isFirstRecord = True Then
+                    utilidadPeor = Math.Round(ventas - costo - gastos)
                     peorvendedor = fq.First().Vendedor.ToString()
                     isFirstRecord = False
-                ElseIf limite2 > Math.Round(sumab - sumae - sumac) Then
-                    limite2 = Math.Round(sumab - sumae - sumac)
+                ElseIf utilidadPeor > Math.Round(ventas - costo - gastos) Then
+                    utilidadPeor = Math.Round(ventas - costo - gastos)
                     peorvendedor = fq.First().Vendedor.ToString()
                 End If
             Next
             lblMejorVendedor.Text = mejorvendedor
             lblPeorVendedor.Text = peorvendedor
-            lblltsMejorvendedor.Text = String.Format("${0:N}", limite)
-            lblltsPeorVendedor.Text = String.Format("${0:N}", limite2)
+            lblltsMejorvendedor.Text = String.Format("${0:N}", utilidadMejor)
+            lblltsPeorVendedor.Text = String.Format("${0:N}", utilidadPeor)
             GraficaVendedores.Series("Utilidad").Points.Clear()
             ' The grid does not allow user-added rows, so Count is the number of sellers found.
             ' With none, the chart and labels stay cleared.
@@ -470,12 +459,12 @@ Public Class frmEdoVendedores
                 If minValue = maxValue Then
 
                     GraficaVendedores.ChartAreas(0).AxisY.Minimum = 0
-                    GraficaVendedores.ChartAreas(0).AxisY.Maximum = maxValue + 0
+                    GraficaVendedores.ChartAreas(0).AxisY.Maximum = maxValue
 
                 Else
 
                     GraficaVendedores.ChartAreas(0).AxisY.Minimum = minValue
-                    GraficaVendedores.ChartAreas(0).AxisY.Maximum = maxValue + 0
+                    GraficaVendedores.ChartAreas(0).AxisY.Maximum = maxValue
 
 
                 End If
@@ -486,7 +475,7 @@ Public Class frmEdoVendedores
             End If
 
         Catch ex As Exception
-            MsgBox("error: " & ex.Message.ToString)
+            MsgBox("error: " & ex.Message)
         End Try
     End Sub
 
@@ -500,9 +489,6 @@ Public Class frmEdoVendedores
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Inside consultaPrincipal, the local variable sumac hides this function.
-    ''' </summary>
     Private Function sumac(dgv As DataGridView, col As Integer) As Double
         sumac = 0
         For index = 0 To dgv.Rows.Count - 1
@@ -733,88 +719,82 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
 
         ' Only month and year are passed on, so the statement covers whole months. For example,
         ' 15/03 to 10/05 asks for months 3 through 5.
-        Dim MesInicio = dtFechaInicio.Value
-        Dim MesFinal = dtFechaFin.Value
-        Dim iMesInicio As String = MesInicio.Month.ToString("00")
-        Dim iMesFinal As String = MesFinal.Month.ToString("00")
-        Dim AnioInicio As String = MesInicio.Year.ToString("0000")
-        Dim AnioFinal As String = MesFinal.Year.ToString("0000")
+        Dim FechaInicio = dtFechaInicio.Value
+        Dim FechaFinal = dtFechaFin.Value
 
-        Dim paramValues As MyParameters = New MyParameters()
-        paramValues.Param1 = CInt(iMesInicio)
-        paramValues.Param2 = CInt(iMesFinal)
-        paramValues.Param3 = CInt(AnioInicio)
-        paramValues.Param4 = CInt(AnioFinal)
-        paramValues.Param5 = idVendedor
+        Dim paramValues As ParametrosEstado = New ParametrosEstado()
+        paramValues.MesInicio = FechaInicio.Month
+        paramValues.MesFinal = FechaFinal.Month
+        paramValues.AnioInicio = FechaInicio.Year
+        paramValues.AnioFinal = FechaFinal.Year
+        paramValues.IdVendedor = idVendedor
 
 
         TablaEstadoResultados(paramValues)
         worker.ReportProgress(100)
 
     End Sub
-    Private DataT As DataTable
-    Private DataT2 As DataTable
-    Private DataT3 As DataTable
-    Private DataT4 As DataTable
+    Private dtResultadosMes As DataTable
+    Private dtGastosOperacion As DataTable
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         miBackWorker.CancelarModal()
         If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     Private Sub TablaEstadoResultados(parameters As Object)
-        Dim paramValues As MyParameters = CType(parameters, MyParameters)
+        Dim paramValues As ParametrosEstado = CType(parameters, ParametrosEstado)
 
-        Dim iMesInicio As Integer = paramValues.Param1
-        Dim iMesFinal As Integer = paramValues.Param2
-        Dim AnioInicio As Integer = paramValues.Param3
-        Dim AnioFinal As Integer = paramValues.Param4
-        Dim idVendedor As String = paramValues.Param5
+        Dim iMesInicio As Integer = paramValues.MesInicio
+        Dim iMesFinal As Integer = paramValues.MesFinal
+        Dim AnioInicio As Integer = paramValues.AnioInicio
+        Dim AnioFinal As Integer = paramValues.AnioFinal
+        Dim idVendedor As String = paramValues.IdVendedor
 
 
-        DataT3 = _consReportes.CLI_SP_GeneraReporteResultadosMes(iMesInicio, iMesFinal, AnioInicio, AnioFinal, idVendedor)
+        dtResultadosMes = _consReportes.CLI_SP_GeneraReporteResultadosMes(iMesInicio, iMesFinal, AnioInicio, AnioFinal, idVendedor)
 
-        DataT4 = _consReportes.CLI_SP_GeneraReporteEstadoRVendedor(iMesInicio, iMesFinal, AnioInicio, AnioFinal, idVendedor)
+        dtGastosOperacion = _consReportes.CLI_SP_GeneraReporteEstadoRVendedor(iMesInicio, iMesFinal, AnioInicio, AnioFinal, idVendedor)
 
         'Combinamos las dos tablas de Estado en una sola
         Dim dtEstado As New DataTable()
 
-        If (DataT3 IsNot Nothing AndAlso DataT3.Rows.Count > 0) And (DataT4 IsNot Nothing AndAlso DataT4.Rows.Count > 0) Then
-            For Each col As DataColumn In DataT3.Columns
-                ' Columns are copied from DataT3 so both merges line up by column name. Merge
+        If (dtResultadosMes IsNot Nothing AndAlso dtResultadosMes.Rows.Count > 0) And (dtGastosOperacion IsNot Nothing AndAlso dtGastosOperacion.Rows.Count > 0) Then
+            For Each col As DataColumn In dtResultadosMes.Columns
+                ' Columns are copied from dtResultadosMes so both merges line up by column name. Merge
                 ' without a primary key appends rows and does not match them.
                 dtEstado.Columns.Add(col.ColumnName, col.DataType)
             Next
 
-            If DataT3 IsNot Nothing AndAlso DataT3.Rows.Count > 0 Then
-                dtEstado.Merge(DataT3)
+            If dtResultadosMes IsNot Nothing AndAlso dtResultadosMes.Rows.Count > 0 Then
+                dtEstado.Merge(dtResultadosMes)
             End If
 
-            ' The layout becomes: DataT3 rows, a blank row, a "GASTOS DE OPERACION" heading, the
-            ' DataT4 rows, a blank row, then operating profit. The paint handlers rely on these
+            ' The layout becomes: dtResultadosMes rows, a blank row, a "GASTOS DE OPERACION" heading, the
+            ' dtGastosOperacion rows, a blank row, then operating profit. The paint handlers rely on these
             ' positions.
             dtEstado.Rows.Add(dtEstado.NewRow)
             dtEstado.Rows.Add("GASTOS DE OPERACION")
 
-            If DataT4 IsNot Nothing AndAlso DataT4.Rows.Count > 0 Then
-                dtEstado.Merge(DataT4)
+            If dtGastosOperacion IsNot Nothing AndAlso dtGastosOperacion.Rows.Count > 0 Then
+                dtEstado.Merge(dtGastosOperacion)
             End If
 
 
             Dim utilidadOpRow As DataRow = dtEstado.NewRow()
             utilidadOpRow("CONCEPTO") = "UTILIDAD DE OPERACION"
             For i As Integer = 1 To dtEstado.Columns.Count - 1
-                ' Row 3 of the combined table must be the gross-profit line from DataT3. The last
-                ' row at this point must be the expense total from DataT4. Convert.ToInt32 rounds
+                ' Row 3 of the combined table must be the gross-profit line from dtResultadosMes. The last
+                ' row at this point must be the expense total from dtGastosOperacion. Convert.ToInt32 rounds
                 ' half to even, so 1234.5 becomes 1234 and 1235.5 becomes 1236.
-                Dim DtUtilidadBruta = Convert.ToInt32(dtEstado.Rows(3)(i))
-                Dim DtGastosTotales = Convert.ToInt32(dtEstado.Rows(dtEstado.Rows.Count - 1)(i))
-                utilidadOpRow(i) = DtUtilidadBruta - DtGastosTotales
+                Dim utilidadBruta = Convert.ToInt32(dtEstado.Rows(3)(i))
+                Dim gastosTotales = Convert.ToInt32(dtEstado.Rows(dtEstado.Rows.Count - 1)(i))
+                utilidadOpRow(i) = utilidadBruta - gastosTotales
             Next
             ' This blank row puts operating profit at Count-1 and the expense total at Count-3,
             ' which are the rows the painting code highlights.
             dtEstado.Rows.Add(dtEstado.NewRow)
             dtEstado.Rows.Add(utilidadOpRow)
-            If DataT3.Rows.Count >= 4 AndAlso DataT4.Rows.Count >= 2 Then
+            If dtResultadosMes.Rows.Count >= 4 AndAlso dtGastosOperacion.Rows.Count >= 2 Then
                 Dim newcolumns = {3, 6, 9, 12, 15, 18, 21, 24, 27, 30, 33, 36}
                 Dim newcolumns2 = {2, 5, 8, 11, 14, 17, 20, 23, 26, 29, 32, 35}
 
@@ -860,12 +840,12 @@ Pub_FechayHora_Str(dtFechaFin.Value, 2))
 
             ' Only one of the two tables has rows here. Whichever is bound is shown raw, without
             ' the combined layout.
-            If DataT3.Rows.Count > 0 Then
-                DGV_clientes.Invoke(Sub() DGV_clientes.DataSource = DataT3)
+            If dtResultadosMes.Rows.Count > 0 Then
+                DGV_clientes.Invoke(Sub() DGV_clientes.DataSource = dtResultadosMes)
             End If
 
-            If DataT4.Rows.Count > 0 Then
-                DGV_clientes.Invoke(Sub() DGV_clientes.DataSource = DataT4)
+            If dtGastosOperacion.Rows.Count > 0 Then
+                DGV_clientes.Invoke(Sub() DGV_clientes.DataSource = dtGastosOperacion)
             End If
         End If
 
