@@ -957,7 +957,7 @@ Partial Class FrmDashboardGlobal
         'PictureBox3
         '
         Me.PictureBox3.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.PictureBox3.Image = Global.quadeNia.My.Resources.Resources.ResourceBitmap1
+        Me.PictureBox3.Image = Global.quadeNia.My.Resources.Resources._1
         Me.PictureBox3.Location = New System.Drawing.Point(366, 14)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(103, 55)
@@ -968,7 +968,7 @@ Partial Class FrmDashboardGlobal
         'PictureBox2
         '
         Me.PictureBox2.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.PictureBox2.Image = Global.quadeNia.My.Resources.Resources.ResourceBitmap2
+        Me.PictureBox2.Image = Global.quadeNia.My.Resources.Resources._2
         Me.PictureBox2.Location = New System.Drawing.Point(366, 14)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(103, 55)
@@ -979,7 +979,7 @@ Partial Class FrmDashboardGlobal
         'PictureBox1
         '
         Me.PictureBox1.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.PictureBox1.Image = Global.quadeNia.My.Resources.Resources.ResourceBitmap3
+        Me.PictureBox1.Image = Global.quadeNia.My.Resources.Resources._3
         Me.PictureBox1.Location = New System.Drawing.Point(366, 7)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(103, 69)

@@ -59,11 +59,11 @@ Partial Class frmAnalisisCliente
     Friend WithEvents ColvcMargenC7 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColvcMargenC8 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColvcMargenC9 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CostMarginColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CostMarginColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CostMarginColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CostMarginColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CostMarginColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColvcMargenC10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColvcMargenC11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColvcMargenC12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColvcMargenC13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColvcMargenC14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColvcPrecioPromedio1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColvcPrecioPromedio2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColvcPrecioPromedio3 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -212,11 +212,11 @@ Partial Class frmAnalisisCliente
         Me.ColvcMargenC7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColvcMargenC8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColvcMargenC9 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CostMarginColumn10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CostMarginColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CostMarginColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CostMarginColumn13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CostMarginColumn14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColvcMargenC10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColvcMargenC11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColvcMargenC12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColvcMargenC13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColvcMargenC14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColvcPrecioPromedio1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColvcPrecioPromedio2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColvcPrecioPromedio3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -1575,7 +1575,7 @@ Partial Class frmAnalisisCliente
         '
         Me.dgvVentasCliente.AllowUserToAddRows = False
         Me.dgvVentasCliente.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvVentasCliente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColVcSucursal, Me.ColVcCodigo, Me.ColVcProducto, Me.ColVcPresentacion, Me.ColvcFactor, Me.ColvcMes1, Me.ColvcMes2, Me.ColvcMes3, Me.ColvcMes4, Me.ColvcMes5, Me.ColvcMes6, Me.ColvcMes7, Me.ColvcMes8, Me.ColvcMes9, Me.ColvcMes10, Me.ColvcMes11, Me.ColvcMes12, Me.ColvcMes13, Me.ColvcMes14, Me.ColvcMargen1, Me.ColvcMargen2, Me.ColvcMargen3, Me.ColvcMargen4, Me.ColvcMargen5, Me.ColvcMargen6, Me.ColvcMargen7, Me.ColvcMargen8, Me.ColvcMargen9, Me.ColvcMargen10, Me.ColvcMargen11, Me.ColvcMargen12, Me.ColvcMargen13, Me.ColvcMargen14, Me.ColvcMargenC1, Me.ColvcMargenC2, Me.ColvcMargenC3, Me.ColvcMargenC4, Me.ColvcMargenC5, Me.ColvcMargenC6, Me.ColvcMargenC7, Me.ColvcMargenC8, Me.ColvcMargenC9, Me.CostMarginColumn10, Me.CostMarginColumn11, Me.CostMarginColumn12, Me.CostMarginColumn13, Me.CostMarginColumn14, Me.ColvcPrecioPromedio1, Me.ColvcPrecioPromedio2, Me.ColvcPrecioPromedio3, Me.ColvcPrecioPromedio4, Me.ColvcPrecioPromedio5, Me.ColvcPrecioPromedio6, Me.ColvcPrecioPromedio7, Me.ColvcPrecioPromedio8, Me.ColvcPrecioPromedio9, Me.ColvcPrecioPromedio10, Me.ColvcPrecioPromedio11, Me.ColvcPrecioPromedio12, Me.ColvcPrecioPromedio13, Me.ColvcPrecioPromedio14})
+        Me.dgvVentasCliente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColVcSucursal, Me.ColVcCodigo, Me.ColVcProducto, Me.ColVcPresentacion, Me.ColvcFactor, Me.ColvcMes1, Me.ColvcMes2, Me.ColvcMes3, Me.ColvcMes4, Me.ColvcMes5, Me.ColvcMes6, Me.ColvcMes7, Me.ColvcMes8, Me.ColvcMes9, Me.ColvcMes10, Me.ColvcMes11, Me.ColvcMes12, Me.ColvcMes13, Me.ColvcMes14, Me.ColvcMargen1, Me.ColvcMargen2, Me.ColvcMargen3, Me.ColvcMargen4, Me.ColvcMargen5, Me.ColvcMargen6, Me.ColvcMargen7, Me.ColvcMargen8, Me.ColvcMargen9, Me.ColvcMargen10, Me.ColvcMargen11, Me.ColvcMargen12, Me.ColvcMargen13, Me.ColvcMargen14, Me.ColvcMargenC1, Me.ColvcMargenC2, Me.ColvcMargenC3, Me.ColvcMargenC4, Me.ColvcMargenC5, Me.ColvcMargenC6, Me.ColvcMargenC7, Me.ColvcMargenC8, Me.ColvcMargenC9, Me.ColvcMargenC10, Me.ColvcMargenC11, Me.ColvcMargenC12, Me.ColvcMargenC13, Me.ColvcMargenC14, Me.ColvcPrecioPromedio1, Me.ColvcPrecioPromedio2, Me.ColvcPrecioPromedio3, Me.ColvcPrecioPromedio4, Me.ColvcPrecioPromedio5, Me.ColvcPrecioPromedio6, Me.ColvcPrecioPromedio7, Me.ColvcPrecioPromedio8, Me.ColvcPrecioPromedio9, Me.ColvcPrecioPromedio10, Me.ColvcPrecioPromedio11, Me.ColvcPrecioPromedio12, Me.ColvcPrecioPromedio13, Me.ColvcPrecioPromedio14})
         Me.dgvVentasCliente.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvVentasCliente.Location = New System.Drawing.Point(3, 2)
         Me.dgvVentasCliente.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
@@ -1989,40 +1989,40 @@ Partial Class frmAnalisisCliente
         Me.ColvcMargenC9.Name = "ColvcMargenC9"
         Me.ColvcMargenC9.Width = 125
         '
-        'CostMarginColumn10
+        'ColvcMargenC10
         '
-        Me.CostMarginColumn10.HeaderText = "vcMargenC10"
-        Me.CostMarginColumn10.MinimumWidth = 6
-        Me.CostMarginColumn10.Name = "ColvcMargenC10"
-        Me.CostMarginColumn10.Width = 125
+        Me.ColvcMargenC10.HeaderText = "vcMargenC10"
+        Me.ColvcMargenC10.MinimumWidth = 6
+        Me.ColvcMargenC10.Name = "ColvcMargenC10"
+        Me.ColvcMargenC10.Width = 125
         '
-        'CostMarginColumn11
+        'ColvcMargenC11
         '
-        Me.CostMarginColumn11.HeaderText = "vcMargenC11"
-        Me.CostMarginColumn11.MinimumWidth = 6
-        Me.CostMarginColumn11.Name = "ColvcMargenC11"
-        Me.CostMarginColumn11.Width = 125
+        Me.ColvcMargenC11.HeaderText = "vcMargenC11"
+        Me.ColvcMargenC11.MinimumWidth = 6
+        Me.ColvcMargenC11.Name = "ColvcMargenC11"
+        Me.ColvcMargenC11.Width = 125
         '
-        'CostMarginColumn12
+        'ColvcMargenC12
         '
-        Me.CostMarginColumn12.HeaderText = "vcMargenC12"
-        Me.CostMarginColumn12.MinimumWidth = 6
-        Me.CostMarginColumn12.Name = "ColvcMargenC12"
-        Me.CostMarginColumn12.Width = 125
+        Me.ColvcMargenC12.HeaderText = "vcMargenC12"
+        Me.ColvcMargenC12.MinimumWidth = 6
+        Me.ColvcMargenC12.Name = "ColvcMargenC12"
+        Me.ColvcMargenC12.Width = 125
         '
-        'CostMarginColumn13
+        'ColvcMargenC13
         '
-        Me.CostMarginColumn13.HeaderText = "vcMargenC13"
-        Me.CostMarginColumn13.MinimumWidth = 6
-        Me.CostMarginColumn13.Name = "ColvcMargenC13"
-        Me.CostMarginColumn13.Width = 125
+        Me.ColvcMargenC13.HeaderText = "vcMargenC13"
+        Me.ColvcMargenC13.MinimumWidth = 6
+        Me.ColvcMargenC13.Name = "ColvcMargenC13"
+        Me.ColvcMargenC13.Width = 125
         '
-        'CostMarginColumn14
+        'ColvcMargenC14
         '
-        Me.CostMarginColumn14.HeaderText = "vcMargenC14"
-        Me.CostMarginColumn14.MinimumWidth = 6
-        Me.CostMarginColumn14.Name = "ColvcMargenC14"
-        Me.CostMarginColumn14.Width = 125
+        Me.ColvcMargenC14.HeaderText = "vcMargenC14"
+        Me.ColvcMargenC14.MinimumWidth = 6
+        Me.ColvcMargenC14.Name = "ColvcMargenC14"
+        Me.ColvcMargenC14.Width = 125
         '
         'ColvcPrecioPromedio1
         '

@@ -33,9 +33,6 @@ Partial Public Class frmAnalisisCliente
             dgvVentasCliente.Columns.Item("ColvcMargen13").Visible = rbMargen.Checked
             dgvVentasCliente.Columns.Item("ColvcMargen14").Visible = rbMargen.Checked
 
-            ' These lookups expect columns named ColvcMargenC10 to ColvcMargenC14. The fields
-            ' CostMarginColumn10 to CostMarginColumn14 are matched here only if their Name
-            ' property carries those strings.
             dgvVentasCliente.Columns.Item("ColvcMargenC1").Visible = rbMargenC.Checked
             dgvVentasCliente.Columns.Item("ColvcMargenC2").Visible = rbMargenC.Checked
             dgvVentasCliente.Columns.Item("ColvcMargenC3").Visible = rbMargenC.Checked

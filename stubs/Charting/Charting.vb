@@ -354,7 +354,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>Returns the new point's index; a text x value numbers the point instead.</summary>
         Public Function AddXY(xValue As Object, ParamArray yValue As Object()) As Integer
             Dim punto As New DataPoint With {.XValue = Count + 1}
-            punto.SetValueXY(If(TypeOf xValue Is String, xValue, CDbl(xValue)), yValue)
+            punto.SetValueXY(xValue, yValue)
             Add(punto)
             Return Count - 1
         End Function

@@ -48,7 +48,7 @@ Namespace My.Resources
         '''<summary>
         '''  Busca un recurso localizado de tipo System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property MoneyBitmap5() As System.Drawing.Bitmap
+        Friend ReadOnly Property _006_money_5() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("_006_money_5", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
@@ -58,7 +58,7 @@ Namespace My.Resources
         '''<summary>
         '''  Busca un recurso localizado de tipo System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property ResourceBitmap1() As System.Drawing.Bitmap
+        Friend ReadOnly Property _1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("1", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
@@ -88,7 +88,7 @@ Namespace My.Resources
         '''<summary>
         '''  Busca un recurso localizado de tipo System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property ResourceBitmap2() As System.Drawing.Bitmap
+        Friend ReadOnly Property _2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("2", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
@@ -98,7 +98,7 @@ Namespace My.Resources
         '''<summary>
         '''  Busca un recurso localizado de tipo System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property ResourceBitmap3() As System.Drawing.Bitmap
+        Friend ReadOnly Property _3() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("3", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
