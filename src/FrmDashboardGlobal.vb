@@ -25,8 +25,7 @@ Public Class FrmDashboardGlobal
         parametros.Add("nameProcedure", "cli.LoadItems")
         parametros.Add("@Tipo", opc)
         parametros.Add("@Todo", todo)
-        Dim dtconsultas = _consultasFillRate.GetConsultaSP(parametros)
-        Return dtconsultas
+        Return _consultasFillRate.GetConsultaSP(parametros)
     End Function
 #End Region
 #Region "LISTBOX EVENTS"

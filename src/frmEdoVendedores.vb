@@ -547,8 +547,8 @@ Public Class frmEdoVendedores
 
     Public Sub CargarDataTable()
 
-        Dim dcantidad As Decimal = CDec(0)
-        Dim dLts As Decimal = CDec(0)
+        Dim dcantidad As Decimal = 0
+        Dim dLts As Decimal = 0
 
         Dim dr As SqlDataReader
 
