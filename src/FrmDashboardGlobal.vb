@@ -31,7 +31,7 @@ Public Class FrmDashboardGlobal
 #Region "LISTBOX EVENTS"
     ''' <summary>
     ''' Unchecking the select-all boxes fires their handlers, which clear the selections before the
-    ''' dependent lists are emptied and regions reload. iEmpresa keeps the last selected item's
+    ''' dependent lists are emptied and regions reload. sEmpresa keeps the last selected item's
     ''' second column.
     ''' </summary>
     Private Sub lb1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lb1.SelectedIndexChanged
@@ -41,11 +41,11 @@ Public Class FrmDashboardGlobal
         lb2.Items.Clear()
         lb4.Items.Clear()
         lb3.Items.Clear()
-        Dim iEmpresa As String = ""
+        Dim sEmpresa As String = ""
         For Each itm As DataRowView In lb1.SelectedItems
-            iEmpresa = itm(1).ToString
+            sEmpresa = itm(1).ToString
         Next
-        Conexiones.LlenarGridConRegion(lb3, iEmpresa)
+        Conexiones.LlenarGridConRegion(lb3, sEmpresa)
     End Sub
     Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked = True Then
@@ -359,7 +359,7 @@ Public Class FrmDashboardGlobal
         ' Ordenarlas fechas
         Dim sortedDates As String() = filteredResults.Keys.OrderBy(Function(key) key).ToArray()
         ' Listas para almacenar los resultados de los cálculos
-        Dim porcentajesNesActual As New List(Of Decimal)()
+        Dim porcentajesNeSe As New List(Of Decimal)()
         Dim porcentajesFillRate As New List(Of Decimal)()
         Dim porcentajesOtif As New List(Of Decimal)()
         ' Hacer los cálculos para cada periodo
@@ -382,7 +382,7 @@ Public Class FrmDashboardGlobal
                 'OTIF
                 Dim porcentajeOtif As Double = (aComplet_unidades_tiempo / dtMes.Rows.Count) * 100
                 ' Each Double percentage is converted to Decimal when added.
-                porcentajesNesActual.Add(porcentajeNeSe)
+                porcentajesNeSe.Add(porcentajeNeSe)
                 porcentajesFillRate.Add(porcentajeFillRate)
                 porcentajesOtif.Add(porcentajeOtif)
             End If
@@ -398,7 +398,7 @@ Public Class FrmDashboardGlobal
         ' Agregar los nuevos datos al gráfico
         For i As Integer = 0 To sortedDates.Length - 1
             ' Points are cleared first, so Points(i) is the point just added for sortedDates(i).
-            seriesNeSe.Points.AddXY(i + 1, porcentajesNesActual(i)) ' Usamos 'i + 1' para el eje X para evitar un periodo 0
+            seriesNeSe.Points.AddXY(i + 1, porcentajesNeSe(i)) ' Usamos 'i + 1' para el eje X para evitar un periodo 0
             seriesFillRate.Points.AddXY(i + 1, porcentajesFillRate(i)) ' Usamos 'i + 1' para el eje X para evitar un periodo 0
             seriesOTIF.Points.AddXY(i + 1, porcentajesOtif(i)) ' Usamos 'i + 1' para el eje X para evitar un periodo 0
             seriesNeSe.Points(i).AxisLabel = sortedDates(i) ' Usamos la fecha de la clave del diccionario como etiqueta en el eje X

@@ -390,7 +390,7 @@ Public Class frmEdoVendedores
             ' of "0", lets every row through. A GastoTT that is not numeric counts as 0. A null
             ' Costo or Litros makes Field throw, and the whole search ends in the error message
             ' below.
-            Dim query = (From x In dtInfoVts.AsEnumerable() Select New With {.Id_Zona = x.Field(Of String)("Id_Zona"), .Zona = x.Field(Of String)("Zona"), .Sucursal = x.Field(Of String)("Sucursal"), .id_Vendedor = x.Field(Of String)("ID_Vendedor"), .Vendedor = x.Field(Of String)("Vendedor"), .Litros = x.Field(Of Double)("Litros"), .ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"), .ImpConIVA = x.Field(Of Double)("Importe_con_IVA"), .CostoC = CDbl(x.Field(Of Decimal)("Costo")), .GastoTT = If(Double.TryParse(x.Field(Of String)("GastoTT"), 0), Double.Parse(x.Field(Of String)("GastoTT")), 0)}).Where(Function(s) s.Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "").Where(Function(s) s.id_Vendedor = v Or v = "0").Where(Function(s) s.Id_Zona = s_Id_ZonaSel Or s_Id_ZonaSel = "").GroupBy(Function(C) C.id_Vendedor)
+            Dim query = (From x In dtInfoVts.AsEnumerable() Select New With {.Id_Zona = x.Field(Of String)("Id_Zona"), .Zona = x.Field(Of String)("Zona"), .Sucursal = x.Field(Of String)("Sucursal"), .id_Vendedor = x.Field(Of String)("ID_Vendedor"), .Vendedor = x.Field(Of String)("Vendedor"), .Litros = x.Field(Of Double)("Litros"), .ImpSinIVA = x.Field(Of Double)("Importe_sin_IVA"), .ImpConIVA = x.Field(Of Double)("Importe_con_IVA"), .Costo = CDbl(x.Field(Of Decimal)("Costo")), .GastoTT = If(Double.TryParse(x.Field(Of String)("GastoTT"), 0), Double.Parse(x.Field(Of String)("GastoTT")), 0)}).Where(Function(s) s.Sucursal = s_id_SucursalSel Or s_id_SucursalSel = "").Where(Function(s) s.id_Vendedor = v Or v = "0").Where(Function(s) s.Id_Zona = s_Id_ZonaSel Or s_Id_ZonaSel = "").GroupBy(Function(C) C.id_Vendedor)
             Dim utilidadMejor As Double = 0.0
             Dim utilidadPeor As Double = 0.0
             Dim mejorvendedor As String = ""
@@ -400,7 +400,7 @@ Public Class frmEdoVendedores
             Dim gastos As Double = 0
             Dim costo As Double = 0
             For Each fq In query
-                costo = fq.Sum(Function(row) row.CostoC)
+                costo = fq.Sum(Function(row) row.Costo)
                 ventas = fq.Sum(Function(row) row.ImpSinIVA)
                 ' Expenses come only from the first row of each group and are not summed, so the
                 ' figure is treated as one total per seller.
