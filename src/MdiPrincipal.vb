@@ -446,7 +446,7 @@ Public Class MdiPrincipal
         CambiarTab("FrmActGastos")
     End Sub
 
-    Private Sub btnEdoResuConsolidado_Click(sender As Object, e As EventArgs)
+    Private Sub btnEdoResuConsolidado_Click(sender As Object, e As EventArgs) Handles btnEdoResuConsolidado.Click
         Glb_sURL_Rpts = "http://reportes.example:8081/app_Reportes/modulos/contabilidad/conta-edores_consolidado.php?I=" & Glb_Usuario & "&E=" & "&G=" & Glb_GrupoUsuario
         CambiarTab("FrmRptsFinanzas")
     End Sub

@@ -135,16 +135,17 @@ Public Class PrincipalTests
     <Fact>
     Public Sub Estados_Financieros_abren_FrmRptsFinanzas_con_la_direccion_de_su_reporte()
         Dim reportes As New Dictionary(Of String, String) From {
-            {"btnEdoRes_Click", "conta-edoresultados"}, {"btnBalGral_Click", "conta-balancegral"},
-            {"btnEdoOriyApl_Click", "conta-edooryapl"}, {"btnGastos_Click", "conta-gastos"},
-            {"btnAnaliticas_Click", "conta-gastos_analiticas"}, {"btnBalResumido_Click", "conta-balresumido"},
-            {"btnFlujoEfectivo_Click", "conta-flujo"}, {"btnEdoResxSuc_Click", "conta-edoresultadosxsucursal"},
-            {"btnEdoResuConsolidado_Click", "conta-edores_consolidado"}}
+            {"btnEdoRes", "conta-edoresultados"}, {"btnBalGral", "conta-balancegral"},
+            {"btnEdoOriyApl", "conta-edooryapl"}, {"btnGastos", "conta-gastos"},
+            {"btnAnaliticas", "conta-gastos_analiticas"}, {"btnBalResumido", "conta-balresumido"},
+            {"btnFlujoEfectivo", "conta-flujo"}, {"btnEdoResxSuc", "conta-edoresultadosxsucursal"},
+            {"btnEdoResuConsolidado", "conta-edores_consolidado"}}
         Using New Dialogos()
             Dim mdi = Entrar("PRADMIN", "clave1")
             Dim pestanas = Control(Of MdiTabControl.TabControl)(mdi, "TabContainerPrincipal")
+            Pulsar(mdi, "btnTabEEFF_Click")
             For Each reporte In reportes
-                Pulsar(mdi, reporte.Key)
+                Control(Of Button)(mdi, reporte.Key).PerformClick()
                 Assert.Equal("http://reportes.example:8081/app_Reportes/modulos/contabilidad/" & reporte.Value &
                              ".php?I=PRADMIN&E=&G=PR DIRECCION", Glb_sURL_Rpts)
                 Dim visor As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) TypeOf f Is FrmRptsFinanzas)
